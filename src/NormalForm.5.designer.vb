@@ -1,0 +1,72 @@
+Imports FZ_CustomControl
+
+Partial Class NormalForm
+    Inherits ProcItemForm.ProcItemForm
+
+    Friend WithEvents tsbNormal As FZ_CustomControl.TabSwitchButtons
+    Friend WithEvents tcNormal As System.Windows.Forms.TabControl
+    Friend WithEvents tabFilter As System.Windows.Forms.TabPage
+    Friend WithEvents imgMain As FZ_CustomControl.SetupImageWindow
+    Friend WithEvents tabRegion As System.Windows.Forms.TabPage
+    Friend WithEvents btnOK As FZ_CustomControl.ImageButton
+    Friend WithEvents btnCancel As FZ_CustomControl.ImageButton
+    Friend WithEvents tabImage As System.Windows.Forms.TabPage
+    Friend WithEvents figSetControll As FZ_CustomControl.FigureSetControl
+    Friend WithEvents grpDispImage As FZ_CustomControl.GroupPanel
+    Friend WithEvents lblthrFreese As FZ_CustomControl.LabelEx
+    Friend WithEvents btnDispChange As FZ_CustomControl.ImageButton
+    Friend WithEvents grpListFilter As FZ_CustomControl.GroupPanel
+    Friend WithEvents listFilter As System.Windows.Forms.ListView
+    Friend WithEvents clmItem As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btnClear As FZ_CustomControl.ImageButton
+    Friend WithEvents btnAdd As FZ_CustomControl.ImageButton
+    Friend WithEvents btnEdit As FZ_CustomControl.ImageButton
+    Friend WithEvents grpNormal As FZ_CustomControl.GroupPanel
+    Friend WithEvents normal_valFilterCount As FZ_CustomControl.ValueSetControl
+    Friend WithEvents btnPanelOK As FZ_CustomControl.ImageButton
+    Friend WithEvents normal_rdoMask55 As FZ_CustomControl.RadioButtonEx
+    Friend WithEvents normal_rdoMask33 As FZ_CustomControl.RadioButtonEx
+    Friend WithEvents lblMaskSize As FZ_CustomControl.LabelEx
+    Friend WithEvents lblTimes As FZ_CustomControl.LabelEx
+    Friend WithEvents grpTarget As FZ_CustomControl.GroupPanel
+    Friend WithEvents cmbFilterImage As FZ_CustomControl.ComboBoxEx
+    Friend WithEvents lblFilterResultImage1 As FZ_CustomControl.LabelEx
+    Friend WithEvents lblSaveReduceImage1 As FZ_CustomControl.LabelEx
+    Friend WithEvents lblTargetImage1 As FZ_CustomControl.LabelEx
+    Friend WithEvents cmbFilterImage2 As FZ_CustomControl.ComboBoxEx
+    Friend WithEvents LabelEx1 As FZ_CustomControl.LabelEx
+    Friend WithEvents LabelEx3 As FZ_CustomControl.LabelEx
+    Friend WithEvents cmbTargetImage2 As FZ_CustomControl.ComboBoxEx
+    Friend WithEvents LabelEx4 As FZ_CustomControl.LabelEx
+    Friend WithEvents cmbTargetImage As FZ_CustomControl.ComboBoxEx
+    Friend WithEvents chNo As System.Windows.Forms.ColumnHeader
+    Friend WithEvents grpOutImage As FZ_CustomControl.GroupPanel
+    Friend WithEvents cbOutImage0 As FZ_CustomControl.CheckBoxEx
+    Friend WithEvents cmbOutImage3 As FZ_CustomControl.ComboBoxEx
+    Friend WithEvents cbOutImage3 As FZ_CustomControl.CheckBoxEx
+    Friend WithEvents cmbOutImage2 As FZ_CustomControl.ComboBoxEx
+    Friend WithEvents cbOutImage2 As FZ_CustomControl.CheckBoxEx
+    Friend WithEvents cmbOutImage1 As FZ_CustomControl.ComboBoxEx
+    Friend WithEvents cbOutImage1 As FZ_CustomControl.CheckBoxEx
+    Friend WithEvents lblOutImage0 As FZ_CustomControl.LabelEx
+    Friend WithEvents vsTargetUnit2 As FZ_CustomControl.ValueSetControl
+    Friend WithEvents vsTargetUnit As FZ_CustomControl.ValueSetControl
+    Friend WithEvents lblTargetUnit2 As FZ_CustomControl.LabelEx
+    Friend WithEvents lblTargetUnit As FZ_CustomControl.LabelEx
+    Friend WithEvents grpHalation As FZ_CustomControl.GroupPanel
+    Friend WithEvents Halation_rbCommon As FZ_CustomControl.RadioButtonEx
+    Friend WithEvents Halation_rbInd As FZ_CustomControl.RadioButtonEx
+    Friend WithEvents Halation_lsGreen As FZ_CustomControl.LimitSlider
+    Friend WithEvents Halation_lblGreen As FZ_CustomControl.LabelEx
+    Friend WithEvents Halation_lsRed As FZ_CustomControl.LimitSlider
+    Friend WithEvents Halation_lblRed As FZ_CustomControl.LabelEx
+    Friend WithEvents Halation_lsCommon As FZ_CustomControl.LimitSlider
+    Friend WithEvents Halation_lsBlue As FZ_CustomControl.LimitSlider
+    Friend WithEvents Halation_lblBlue As FZ_CustomControl.LabelEx
+    Friend WithEvents Halation_lblGray As FZ_CustomControl.LabelEx
+    Friend WithEvents grpShading As FZ_CustomControl.GroupPanel
+    Friend WithEvents Shading_lblDirection As FZ_CustomControl.LabelEx
+    Friend WithEvents Shading_cbRemove As FZ_CustomControl.CheckBoxEx
+    Friend WithEvents Shading_ssFilterSize As FZ_CustomControl.SliderSet
+    Friend WithEvents Shading_cbFilter As FZ_CustomControl.ComboBoxEx
+End Class
