@@ -9,11 +9,6 @@ Imports System.Math
 Partial Public Class NormalForm
     Inherits ProcItemForm.ProcItemForm
 
-    ''' <summary>
-    ''' Win32 message that turns a window's redrawing off (wParam 0) or back on (nonzero), so a list
-    ''' can be changed without flicker.
-    ''' </summary>
-    Private Const WM_SETREDRAW As Integer = &HB 'アイテム再描画用マクロ
     Dim bThFreDiv As Boolean = False
     ''' <summary>
     ''' Each of the 31 rows holds a filter name, the same name again, and a category; NoFilter is

@@ -1,0 +1,89 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+Imports FilterAdvanced_UI
+
+''' <summary>
+''' Opens the settings window on a copy of the sample scene the way the host program does, runs a
+''' test's steps in it as a user would, then closes it with OK or Cancel.
+''' </summary>
+Friend Class HostSession
+    Public Const FilterUnitNo As Integer = 4
+    Public ReadOnly ScenePath As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".scene")
+
+    Shared Sub New()
+        Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
+    End Sub
+
+    Public Sub New(Optional ByVal changes As String = "")
+        Dim sample As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sample.scene")
+        File.WriteAllText(ScenePath, File.ReadAllText(sample) & changes)
+    End Sub
+
+    ''' <summary>The data of the Advanced Filter unit while the window is open.</summary>
+    Public Shared ReadOnly Property Data As Dictionary(Of String, String)
+        Get
+            Return SensorHost.Scene.UnitOf(FilterUnitNo).Data
+        End Get
+    End Property
+
+    Public Shared Function Number(ByVal ident As String) As Double
+        Return SensorHost.Scene.UnitOf(FilterUnitNo).GetNumber(ident)
+    End Function
+
+    ''' <summary>Runs steps in the shown window, then closes it with closeWith; gives its result.</summary>
+    Public Function Run(ByVal steps As Action(Of NormalForm), Optional ByVal closeWith As String = "btnCancel") As DialogResult
+        Dim failure As Exception = Nothing
+        Dim result As DialogResult
+        Dim ui As New Thread(
+            Sub()
+                WhenShown("NormalForm",
+                    Sub(form)
+                        Try
+                            steps(CType(form, NormalForm))
+                        Catch ex As Exception
+                            failure = ex
+                        End Try
+                        If form.Visible Then Click(form, closeWith)
+                    End Sub)
+                Try
+                    result = Host.HostProgram.OpenSettings(ScenePath, FilterUnitNo)
+                Catch ex As Exception
+                    If failure Is Nothing Then failure = ex
+                End Try
+            End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        ui.Start()
+        If Not ui.Join(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("the window did not close")
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+        Return result
+    End Function
+
+    ''' <summary>Answers the window named name once it is shown (from a timer, as modal windows block).</summary>
+    Public Shared Sub WhenShown(ByVal name As String, ByVal answer As Action(Of Form))
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                Dim shown As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = name AndAlso f.Visible)
+                If shown Is Nothing Then Return
+                timer.Dispose()
+                answer(shown)
+            End Sub
+        timer.Start()
+    End Sub
+
+    Public Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
+        Return CType(parent.Controls.Find(name, True).Single(), T)
+    End Function
+
+    ''' <summary>Clicks the named control, as the mouse would.</summary>
+    Public Shared Sub Click(ByVal parent As Control, ByVal name As String)
+        Raise(Find(Of Control)(parent, name), "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Raises one of the control's own events through its On... method.</summary>
+    Public Shared Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+End Class
