@@ -73,6 +73,19 @@ Friend Class HostSession
         timer.Start()
     End Sub
 
+    ''' <summary>The filter list's rows as "No.|name|ON/OFF".</summary>
+    Public Shared Function ListRows(ByVal form As NormalForm) As String()
+        Return Find(Of ListView)(form, "listFilter").Items.Cast(Of ListViewItem)().Select( _
+            Function(row) String.Join("|", row.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))).ToArray()
+    End Function
+
+    ''' <summary>Selects the row alone, as a click on it does.</summary>
+    Public Shared Sub SelectRow(ByVal form As NormalForm, ByVal row As Integer)
+        Dim list As ListView = Find(Of ListView)(form, "listFilter")
+        list.SelectedItems.Clear()
+        list.Items(row).Selected = True
+    End Sub
+
     Public Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
         Return CType(parent.Controls.Find(name, True).Single(), T)
     End Function

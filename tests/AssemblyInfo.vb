@@ -1,0 +1,2 @@
+' The tests open WinForms windows, one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
