@@ -218,13 +218,13 @@ Public Class FilterListTests
                 SelectRow(form, 1)
                 Click(form, "btnEdit")
                 Data("targetKind01") = "2"
-                Data("targetUnit01") = "1"
+                Data("targetUnit01") = "2"
                 Raise(form, "OnKeyDown", New KeyEventArgs(Keys.F5))
                 kind = Find(Of ComboBoxEx)(form, "cmbTargetImage").SelectedIndex
                 unit = CStr(Find(Of ComboBoxEx)(form, "cbUnitImage").SelectedItem)
             End Sub)
         Assert.Equal(2, kind)
-        Assert.Equal("1.Search", unit)
+        Assert.Equal("2.Search", unit)
     End Sub
 
 End Class

@@ -20,6 +20,22 @@ Friend Class HostSession
         File.WriteAllText(ScenePath, File.ReadAllText(sample) & changes)
     End Sub
 
+    ''' <summary>Scene lines that make the unit's filters those kinds, in order, switched on.</summary>
+    Public Shared Function Filters(ByVal ParamArray kinds As Integer()) As String
+        Dim lines As New Text.StringBuilder("filterNum=" & kinds.Length & vbLf)
+        For no As Integer = 0 To kinds.Length - 1
+            lines.Append("filterKind" & no.ToString("00") & "=" & kinds(no) & vbLf)
+            lines.Append("filterEnable" & no.ToString("00") & "=1" & vbLf)
+        Next
+        Return lines.ToString()
+    End Function
+
+    ''' <summary>Opens the panel of the filter in row, as Edit does.</summary>
+    Public Shared Sub Edit(ByVal form As NormalForm, ByVal row As Integer)
+        SelectRow(form, row)
+        Click(form, "btnEdit")
+    End Sub
+
     ''' <summary>The data of the Advanced Filter unit while the window is open.</summary>
     Public Shared ReadOnly Property Data As Dictionary(Of String, String)
         Get

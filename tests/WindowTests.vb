@@ -12,7 +12,7 @@ Public Class WindowTests
                 sources = HostSession.Find(Of ComboBoxEx)(form, "cbUnitImage").Items.Cast(Of String)().ToArray()
             End Sub)
         Assert.Equal({"0|Median|FilterEnableON", "1|Binary|FilterEnableOFF", "2|"}, rows)
-        Assert.Equal({"NoneString", "1.Search", "*2.Edge Position"}, sources)
+        Assert.Equal({"NoneString", "2.Search", "*3.Edge Position"}, sources)
     End Sub
 
     <Fact>

@@ -92,6 +92,16 @@ Namespace FZ_CustomControl
             End Set
         End Property
 
+        ''' <summary>Set through CheckState, so that CheckStateChanged follows CheckedChanged under Mono too.</summary>
+        Public Shadows Property Checked As Boolean
+            Get
+                Return MyBase.Checked
+            End Get
+            Set(ByVal value As Boolean)
+                CheckState = If(value, Windows.Forms.CheckState.Checked, Windows.Forms.CheckState.Unchecked)
+            End Set
+        End Property
+
         Private Sub LoadFromUnit() Implements IUnitBound.LoadFromUnit
             Dim stored As Double
             If UnitBinding.Read(Me, UnitNo, ident, stored) Then Checked = (stored <> ValueOff)
