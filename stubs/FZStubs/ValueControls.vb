@@ -6,7 +6,7 @@ Namespace FZ_CustomControl
 
     ''' <summary>Number editors (a box and a slider) for one value of a control.</summary>
     Friend Class NumberEditor
-        Public ReadOnly Box As New NumericUpDown With {.Width = 80, .TextAlign = HorizontalAlignment.Right}
+        Public ReadOnly Box As New NumericUpDown With {.Width = 80}
         Public ReadOnly Track As New TrackBar With {.AutoSize = False, .Height = 26, .TickStyle = TickStyle.None}
         Private updating As Boolean
         Private scale As Double = 1
