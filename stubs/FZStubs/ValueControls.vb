@@ -42,19 +42,22 @@ Namespace FZ_CustomControl
         End Sub
     End Class
 
-    ''' <summary>One bound number within MinValue..MaxValue; a change is stored, then ValueChanged.</summary>
-    Public MustInherit Class SingleValueControl
+    ''' <summary>
+    ''' Bound numbers within MinValue..MaxValue, each with its editors: a change is stored, then
+    ''' raised (OnValueStored, then ValueChanged), then RefreshWindow shows it.
+    ''' </summary>
+    Public MustInherit Class NumberSetControl
         Inherits UserControl
         Implements IUnitBound
 
-        Private ident As String = ""
-        Private current As Double
+        Private ReadOnly idents As String()
+        Private ReadOnly values As Double()
+        Friend ReadOnly Editors As NumberEditor()
         Private min As Double = 0
         Private max As Double = 100
         Private digits As Integer
         Private small As Double = 1
         Private large As Double = 10
-        Friend ReadOnly Editor As NumberEditor
 
         Public Event ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         Public Property DataType As DATATYPE
@@ -66,20 +69,25 @@ Namespace FZ_CustomControl
         Public Property Interval As Integer
         Public Property PushMargin As Integer
 
-        Protected Sub New()
-            Editor = New NumberEditor(Sub(entered) SetCurrent(entered))
-            ShowCurrent()
+        Protected Sub New(ByVal count As Integer)
+            idents = New String(count - 1) {}
+            values = New Double(count - 1) {}
+            Editors = New NumberEditor(count - 1) {}
+            For i As Integer = 0 To count - 1
+                Dim index As Integer = i
+                Editors(i) = New NumberEditor(Sub(entered) SetValue(index, entered))
+            Next
+            ShowValues()
         End Sub
 
-        Public Property DataIdent As String
-            Get
-                Return ident
-            End Get
-            Set(ByVal value As String)
-                ident = value
-                UnitBinding.Load(Me)
-            End Set
-        End Property
+        Protected Function GetIdent(ByVal index As Integer) As String
+            Return idents(index)
+        End Function
+
+        Protected Sub SetIdent(ByVal index As Integer, ByVal ident As String)
+            idents(index) = ident
+            UnitBinding.Load(Me)
+        End Sub
 
         Public Property MinValue As Double
             Get
@@ -87,8 +95,7 @@ Namespace FZ_CustomControl
             End Get
             Set(ByVal value As Double)
                 min = value
-                current = Clamp(current)
-                ShowCurrent()
+                ClampAll()
             End Set
         End Property
 
@@ -98,8 +105,7 @@ Namespace FZ_CustomControl
             End Get
             Set(ByVal value As Double)
                 max = value
-                current = Clamp(current)
-                ShowCurrent()
+                ClampAll()
             End Set
         End Property
 
@@ -109,7 +115,7 @@ Namespace FZ_CustomControl
             End Get
             Set(ByVal value As Integer)
                 digits = value
-                ShowCurrent()
+                ShowValues()
             End Set
         End Property
 
@@ -119,7 +125,7 @@ Namespace FZ_CustomControl
             End Get
             Set(ByVal value As Double)
                 small = value
-                ShowCurrent()
+                ShowValues()
             End Set
         End Property
 
@@ -129,7 +135,7 @@ Namespace FZ_CustomControl
             End Get
             Set(ByVal value As Double)
                 large = value
-                ShowCurrent()
+                ShowValues()
             End Set
         End Property
 
@@ -137,33 +143,71 @@ Namespace FZ_CustomControl
             Return Math.Round(Math.Max(min, Math.Min(max, value)), digits)
         End Function
 
-        Private Sub ShowCurrent()
-            Editor.Show(current, min, max, digits, small, large)
+        ''' <summary>A range change keeps the values within it without storing them.</summary>
+        Private Sub ClampAll()
+            For i As Integer = 0 To values.Length - 1
+                values(i) = Clamp(values(i))
+            Next
+            ShowValues()
         End Sub
 
-        Protected Function GetCurrent() As Double
-            Return current
+        Private Sub ShowValues()
+            For i As Integer = 0 To values.Length - 1
+                Editors(i).Show(values(i), min, max, digits, small, large)
+            Next
+        End Sub
+
+        Protected Function GetValue(ByVal index As Integer) As Double
+            Return values(index)
         End Function
 
-        ''' <summary>Sets the value (kept in range); a change is stored, then raised.</summary>
-        Protected Sub SetCurrent(ByVal value As Double)
+        ''' <summary>Sets a value (kept in range); a change is stored, then raised.</summary>
+        Protected Sub SetValue(ByVal index As Integer, ByVal value As Double)
             value = Clamp(value)
-            If value = current Then
-                ShowCurrent()
-                Return
-            End If
-            current = value
-            ShowCurrent()
-            If Not UnitBinding.Raises(Me) Then Return
-            UnitBinding.Write(Me, UnitNo, ident, current)
+            Dim changed As Boolean = (value <> values(index))
+            values(index) = value
+            ShowValues()
+            If Not changed OrElse Not UnitBinding.Raises(Me) Then Return
+            UnitBinding.Write(Me, UnitNo, idents(index), value)
+            OnValueStored(index)
             RaiseEvent ValueChanged(Me, EventArgs.Empty)
             UnitBinding.RefreshAfter(RefreshWindow)
         End Sub
 
+        ''' <summary>Raises the event of one value, before ValueChanged.</summary>
+        Protected Overridable Sub OnValueStored(ByVal index As Integer)
+        End Sub
+
         Private Sub LoadFromUnit() Implements IUnitBound.LoadFromUnit
             Dim stored As Double
-            If UnitBinding.Read(Me, UnitNo, ident, stored) Then SetCurrent(stored)
+            For i As Integer = 0 To idents.Length - 1
+                If UnitBinding.Read(Me, UnitNo, idents(i), stored) Then SetValue(i, stored)
+            Next
         End Sub
+    End Class
+
+    ''' <summary>One bound number; DataIdent names it.</summary>
+    Public MustInherit Class SingleValueControl
+        Inherits NumberSetControl
+
+        Protected Sub New()
+            MyBase.New(1)
+        End Sub
+
+        Friend ReadOnly Property Editor As NumberEditor
+            Get
+                Return Editors(0)
+            End Get
+        End Property
+
+        Public Property DataIdent As String
+            Get
+                Return GetIdent(0)
+            End Get
+            Set(ByVal value As String)
+                SetIdent(0, value)
+            End Set
+        End Property
     End Class
 
     ''' <summary>A titled slider with a number box; Measurement is its value.</summary>
@@ -184,10 +228,10 @@ Namespace FZ_CustomControl
 
         Public Property Measurement As Double
             Get
-                Return GetCurrent()
+                Return GetValue(0)
             End Get
             Set(ByVal value As Double)
-                SetCurrent(value)
+                SetValue(0, value)
             End Set
         End Property
 
@@ -233,10 +277,10 @@ Namespace FZ_CustomControl
 
         Public Property Value As Double
             Get
-                Return GetCurrent()
+                Return GetValue(0)
             End Get
             Set(ByVal value As Double)
-                SetCurrent(value)
+                SetValue(0, value)
             End Set
         End Property
 
@@ -257,73 +301,50 @@ Namespace FZ_CustomControl
         Public Property Measurement As Double
     End Class
 
-    ''' <summary>
-    ''' A bound lower and upper value (DataIdentLow, DataIdentUpp) within MinValue..MaxValue: a
-    ''' change is stored, then ValueChangedLow or ValueChangedUpp, then ValueChanged.
-    ''' </summary>
+    ''' <summary>A bound lower and upper value (DataIdentLow, DataIdentUpp), each on a row.</summary>
     Public MustInherit Class RangeValueControl
-        Inherits UserControl
-        Implements IUnitBound
+        Inherits NumberSetControl
 
-        Private ReadOnly identOf(1) As String
-        Private ReadOnly values(1) As Double
-        Private ReadOnly editors(1) As NumberEditor
-        Private min As Double = 0
-        Private max As Double = 255
-        Private digits As Integer
-        Private small As Double = 1
-        Private large As Double = 10
-
-        Public Event ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         Public Event ValueChangedLow(ByVal sender As Object, ByVal e As EventArgs)
         Public Event ValueChangedUpp(ByVal sender As Object, ByVal e As EventArgs)
         Public Property DataIdent As String
-        Public Property DataType As DATATYPE
-        Public Property UnitNo As Integer = -1
-        Public Property RefreshWindow As Control
-        Public Property StopChangeEvent As Boolean
-        Public Property TextIdent As String
-        Public Property TransparentBackground As Boolean
 
         ''' <summary>Lays out a row (box, and slider when withSliders) for each value.</summary>
         Protected Sub New(ByVal withSliders As Boolean)
-            For i As Integer = 0 To 1
-                Dim index As Integer = i
-                editors(i) = New NumberEditor(Sub(entered) SetValue(index, entered))
+            MyBase.New(2)
+            MaxValue = 255
+            For Each editor As NumberEditor In Editors
                 Dim row As New Panel With {.Dock = DockStyle.Top, .Height = 28}
-                editors(i).Box.Dock = DockStyle.Right
-                editors(i).Track.Dock = DockStyle.Fill
-                If withSliders Then row.Controls.Add(editors(i).Track)
-                row.Controls.Add(editors(i).Box)
+                editor.Box.Dock = DockStyle.Right
+                editor.Track.Dock = DockStyle.Fill
+                If withSliders Then row.Controls.Add(editor.Track)
+                row.Controls.Add(editor.Box)
                 Controls.Add(row)
                 row.BringToFront()
             Next
-            ShowValues()
         End Sub
 
         Public Property DataIdentLow As String
             Get
-                Return identOf(0)
+                Return GetIdent(0)
             End Get
             Set(ByVal value As String)
-                identOf(0) = value
-                UnitBinding.Load(Me)
+                SetIdent(0, value)
             End Set
         End Property
 
         Public Property DataIdentUpp As String
             Get
-                Return identOf(1)
+                Return GetIdent(1)
             End Get
             Set(ByVal value As String)
-                identOf(1) = value
-                UnitBinding.Load(Me)
+                SetIdent(1, value)
             End Set
         End Property
 
         Public Property LowValue As Double
             Get
-                Return values(0)
+                Return GetValue(0)
             End Get
             Set(ByVal value As Double)
                 SetValue(0, value)
@@ -332,104 +353,19 @@ Namespace FZ_CustomControl
 
         Public Property UppValue As Double
             Get
-                Return values(1)
+                Return GetValue(1)
             End Get
             Set(ByVal value As Double)
                 SetValue(1, value)
             End Set
         End Property
 
-        Public Property MinValue As Double
-            Get
-                Return min
-            End Get
-            Set(ByVal value As Double)
-                min = value
-                ClampAll()
-            End Set
-        End Property
-
-        Public Property MaxValue As Double
-            Get
-                Return max
-            End Get
-            Set(ByVal value As Double)
-                max = value
-                ClampAll()
-            End Set
-        End Property
-
-        Public Property DecimalDigits As Integer
-            Get
-                Return digits
-            End Get
-            Set(ByVal value As Integer)
-                digits = value
-                ShowValues()
-            End Set
-        End Property
-
-        Public Property SmallChange As Double
-            Get
-                Return small
-            End Get
-            Set(ByVal value As Double)
-                small = value
-                ShowValues()
-            End Set
-        End Property
-
-        Public Property LargeChange As Double
-            Get
-                Return large
-            End Get
-            Set(ByVal value As Double)
-                large = value
-                ShowValues()
-            End Set
-        End Property
-
-        Private Function Clamp(ByVal value As Double) As Double
-            Return Math.Round(Math.Max(min, Math.Min(max, value)), digits)
-        End Function
-
-        ''' <summary>A range change keeps both values within it without storing them.</summary>
-        Private Sub ClampAll()
-            values(0) = Clamp(values(0))
-            values(1) = Clamp(values(1))
-            ShowValues()
-        End Sub
-
-        Private Sub ShowValues()
-            For i As Integer = 0 To 1
-                editors(i).Show(values(i), min, max, digits, small, large)
-            Next
-        End Sub
-
-        Private Sub SetValue(ByVal index As Integer, ByVal value As Double)
-            value = Clamp(value)
-            If value = values(index) Then
-                ShowValues()
-                Return
-            End If
-            values(index) = value
-            ShowValues()
-            If Not UnitBinding.Raises(Me) Then Return
-            UnitBinding.Write(Me, UnitNo, identOf(index), value)
+        Protected Overrides Sub OnValueStored(ByVal index As Integer)
             If index = 0 Then
                 RaiseEvent ValueChangedLow(Me, EventArgs.Empty)
             Else
                 RaiseEvent ValueChangedUpp(Me, EventArgs.Empty)
             End If
-            RaiseEvent ValueChanged(Me, EventArgs.Empty)
-            UnitBinding.RefreshAfter(RefreshWindow)
-        End Sub
-
-        Private Sub LoadFromUnit() Implements IUnitBound.LoadFromUnit
-            Dim stored As Double
-            For i As Integer = 0 To 1
-                If UnitBinding.Read(Me, UnitNo, identOf(i), stored) Then SetValue(i, stored)
-            Next
         End Sub
     End Class
 
@@ -442,8 +378,6 @@ Namespace FZ_CustomControl
         Public Property SliderPosReverse As Boolean
         Public Property TickFrequency As Double
         Public Property TickStyle As TickStyle
-        Public Property Interval As Integer
-        Public Property PushMargin As Integer
 
         Public Sub New()
             MyBase.New(True)
