@@ -335,75 +335,19 @@ Namespace FZ_CustomControl
 
     ''' <summary>Number boxes for bound values that the colour controls share.</summary>
     Public MustInherit Class MultiValueControl
-        Inherits UserControl
-        Implements IUnitBound
+        Inherits NumberSetControl
 
-        Private ReadOnly idents As String()
-        Private ReadOnly values As Integer()
-        Private ReadOnly maxima As Integer()
-        Private ReadOnly editors As NumberEditor()
-
-        Public Event ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         Public Property DataIdent As String
-        Public Property DataType As DATATYPE
-        Public Property UnitNo As Integer = -1
-        Public Property RefreshWindow As Control
-        Public Property StopChangeEvent As Boolean
-        Public Property TextIdent As String
-        Public Property TransparentBackground As Boolean
         Public Property ImageWindow As SetupImageWindow
 
         ''' <summary>One box a value, named names(i), from 0 to maxima(i), in rows of perRow.</summary>
-        Protected Sub New(ByVal names As String(), ByVal maxima As Integer(), ByVal perRow As Integer, ByVal top As Integer)
-            Me.maxima = maxima
-            idents = New String(names.Length - 1) {}
-            values = New Integer(names.Length - 1) {}
-            editors = New NumberEditor(names.Length - 1) {}
+        Protected Sub New(ByVal names As String(), ByVal maxima As Double(), ByVal perRow As Integer, ByVal top As Integer)
+            MyBase.New(names.Length, maxima)
             For i As Integer = 0 To names.Length - 1
-                Dim index As Integer = i
-                editors(i) = New NumberEditor(Sub(entered) SetValue(index, CInt(entered)))
-                editors(i).Box.Name = names(i)
-                editors(i).Box.Width = 60
-                editors(i).Box.Location = New Point(30 + 70 * (i Mod perRow), top + 28 * (i \ perRow))
-                Controls.Add(editors(i).Box)
-                editors(i).Show(0, 0, maxima(i), 0, 1, 10)
-            Next
-        End Sub
-
-        Protected Function GetIdent(ByVal index As Integer) As String
-            Return idents(index)
-        End Function
-
-        Protected Sub SetIdent(ByVal index As Integer, ByVal ident As String)
-            idents(index) = ident
-            UnitBinding.Load(Me)
-        End Sub
-
-        Protected Function GetValue(ByVal index As Integer) As Integer
-            Return values(index)
-        End Function
-
-        ''' <summary>Sets a value (kept in range); a change is stored, then ValueChanged.</summary>
-        Protected Sub SetValue(ByVal index As Integer, ByVal value As Integer)
-            value = Math.Max(0, Math.Min(maxima(index), value))
-            editors(index).Show(value, 0, maxima(index), 0, 1, 10)
-            If value = values(index) Then Return
-            values(index) = value
-            OnValuesShown()
-            If Not UnitBinding.Raises(Me) Then Return
-            UnitBinding.Write(Me, UnitNo, idents(index), value)
-            RaiseEvent ValueChanged(Me, EventArgs.Empty)
-            UnitBinding.RefreshAfter(RefreshWindow)
-        End Sub
-
-        ''' <summary>Called when a value shown has changed.</summary>
-        Protected Overridable Sub OnValuesShown()
-        End Sub
-
-        Private Sub LoadFromUnit() Implements IUnitBound.LoadFromUnit
-            Dim stored As Double
-            For i As Integer = 0 To idents.Length - 1
-                If UnitBinding.Read(Me, UnitNo, idents(i), stored) Then SetValue(i, CInt(stored))
+                Editors(i).Box.Name = names(i)
+                Editors(i).Box.Width = 60
+                Editors(i).Box.Location = New Point(30 + 70 * (i Mod perRow), top + 28 * (i \ perRow))
+                Controls.Add(Editors(i).Box)
             Next
         End Sub
     End Class
@@ -425,7 +369,7 @@ Namespace FZ_CustomControl
         Public Property GetColorMode As ColorMode
 
         Public Sub New()
-            MyBase.New({"H_Low", "H_Upp", "S_Low", "S_Upp", "V_Low", "V_Upp"}, {359, 359, 255, 255, 255, 255}, 2, 172)
+            MyBase.New({"H_Low", "H_Upp", "S_Low", "S_Upp", "V_Low", "V_Upp"}, New Double() {359, 359, 255, 255, 255, 255}, 2, 172)
             Controls.Add(pad)
             For Each name As String In {"H", "S", "V"}
                 Controls.Add(New Label With {.Text = name, .AutoSize = True, .Location = New Point(8, 175 + 28 * Array.IndexOf({"H", "S", "V"}, name))})
@@ -490,7 +434,7 @@ Namespace FZ_CustomControl
 
         Public Property H_Low As Integer
             Get
-                Return GetValue(HLow)
+                Return CInt(GetValue(HLow))
             End Get
             Set(ByVal value As Integer)
                 SetValue(HLow, value)
@@ -499,7 +443,7 @@ Namespace FZ_CustomControl
 
         Public Property H_Upp As Integer
             Get
-                Return GetValue(HUpp)
+                Return CInt(GetValue(HUpp))
             End Get
             Set(ByVal value As Integer)
                 SetValue(HUpp, value)
@@ -508,7 +452,7 @@ Namespace FZ_CustomControl
 
         Public Property S_Low As Integer
             Get
-                Return GetValue(SLow)
+                Return CInt(GetValue(SLow))
             End Get
             Set(ByVal value As Integer)
                 SetValue(SLow, value)
@@ -517,7 +461,7 @@ Namespace FZ_CustomControl
 
         Public Property S_Upp As Integer
             Get
-                Return GetValue(SUpp)
+                Return CInt(GetValue(SUpp))
             End Get
             Set(ByVal value As Integer)
                 SetValue(SUpp, value)
@@ -526,7 +470,7 @@ Namespace FZ_CustomControl
 
         Public Property V_Low As Integer
             Get
-                Return GetValue(VLow)
+                Return CInt(GetValue(VLow))
             End Get
             Set(ByVal value As Integer)
                 SetValue(VLow, value)
@@ -535,7 +479,7 @@ Namespace FZ_CustomControl
 
         Public Property V_Upp As Integer
             Get
-                Return GetValue(VUpp)
+                Return CInt(GetValue(VUpp))
             End Get
             Set(ByVal value As Integer)
                 SetValue(VUpp, value)
@@ -655,7 +599,7 @@ Namespace FZ_CustomControl
         Public Property CompactMode As Boolean
 
         Public Sub New()
-            MyBase.New({"R", "G", "B"}, {255, 255, 255}, 1, 4)
+            MyBase.New({"R", "G", "B"}, New Double() {255, 255, 255}, 1, 4)
             Controls.Add(swatch)
             Controls.Add(extractButton)
             For Each name As String In {"R", "G", "B"}
@@ -694,7 +638,7 @@ Namespace FZ_CustomControl
 
         Public Property R As Integer
             Get
-                Return GetValue(0)
+                Return CInt(GetValue(0))
             End Get
             Set(ByVal value As Integer)
                 SetValue(0, value)
@@ -703,7 +647,7 @@ Namespace FZ_CustomControl
 
         Public Property G As Integer
             Get
-                Return GetValue(1)
+                Return CInt(GetValue(1))
             End Get
             Set(ByVal value As Integer)
                 SetValue(1, value)
@@ -712,7 +656,7 @@ Namespace FZ_CustomControl
 
         Public Property B As Integer
             Get
-                Return GetValue(2)
+                Return CInt(GetValue(2))
             End Get
             Set(ByVal value As Integer)
                 SetValue(2, value)

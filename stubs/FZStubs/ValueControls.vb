@@ -52,6 +52,8 @@ Namespace FZ_CustomControl
 
         Private ReadOnly idents As String()
         Private ReadOnly values As Double()
+        ''' <summary>Upper limit of each value, where MaxValue is not it.</summary>
+        Private ReadOnly limits As Double()
         Friend ReadOnly Editors As NumberEditor()
         Private min As Double = 0
         Private max As Double = 100
@@ -69,7 +71,8 @@ Namespace FZ_CustomControl
         Public Property Interval As Integer
         Public Property PushMargin As Integer
 
-        Protected Sub New(ByVal count As Integer)
+        Protected Sub New(ByVal count As Integer, Optional ByVal limits As Double() = Nothing)
+            Me.limits = limits
             idents = New String(count - 1) {}
             values = New Double(count - 1) {}
             Editors = New NumberEditor(count - 1) {}
@@ -139,21 +142,25 @@ Namespace FZ_CustomControl
             End Set
         End Property
 
-        Private Function Clamp(ByVal value As Double) As Double
-            Return Math.Round(Math.Max(min, Math.Min(max, value)), digits)
+        Private Function Upper(ByVal index As Integer) As Double
+            Return If(limits Is Nothing, max, limits(index))
+        End Function
+
+        Private Function Clamp(ByVal index As Integer, ByVal value As Double) As Double
+            Return Math.Round(Math.Max(min, Math.Min(Upper(index), value)), digits)
         End Function
 
         ''' <summary>A range change keeps the values within it without storing them.</summary>
         Private Sub ClampAll()
             For i As Integer = 0 To values.Length - 1
-                values(i) = Clamp(values(i))
+                values(i) = Clamp(i, values(i))
             Next
             ShowValues()
         End Sub
 
         Private Sub ShowValues()
             For i As Integer = 0 To values.Length - 1
-                Editors(i).Show(values(i), min, max, digits, small, large)
+                Editors(i).Show(values(i), min, Upper(i), digits, small, large)
             Next
         End Sub
 
@@ -163,15 +170,21 @@ Namespace FZ_CustomControl
 
         ''' <summary>Sets a value (kept in range); a change is stored, then raised.</summary>
         Protected Sub SetValue(ByVal index As Integer, ByVal value As Double)
-            value = Clamp(value)
+            value = Clamp(index, value)
             Dim changed As Boolean = (value <> values(index))
             values(index) = value
             ShowValues()
-            If Not changed OrElse Not UnitBinding.Raises(Me) Then Return
+            If Not changed Then Return
+            OnValuesShown()
+            If Not UnitBinding.Raises(Me) Then Return
             UnitBinding.Write(Me, UnitNo, idents(index), value)
             OnValueStored(index)
             RaiseEvent ValueChanged(Me, EventArgs.Empty)
             UnitBinding.RefreshAfter(RefreshWindow)
+        End Sub
+
+        ''' <summary>Called when a value shown has changed.</summary>
+        Protected Overridable Sub OnValuesShown()
         End Sub
 
         ''' <summary>Raises the event of one value, before ValueChanged.</summary>
