@@ -71,6 +71,19 @@ Public Class ImageTests
     End Sub
 
     <Fact>
+    Public Sub AutomaticExtractionFitsTheRangeToThePointsPickedOnThePad()
+        Call New HostSession(Filters(23) & "imageFormat00=3" & vbLf).Run(
+            Sub(form)
+                Edit(form, 0)
+                Find(Of CheckBoxEx)(form, "Extract_cbAuto").Checked = True
+                Dim pad As Control = Find(Of Control)(Find(Of ColorExtractControl)(form, "Extract_ceColor"), "pad")
+                Raise(pad, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 60, 40, 0))
+                Raise(pad, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 120, 80, 0))
+            End Sub)
+        Assert.Equal({90.0, 180, 127, 191}, {"lowH", "uppH", "lowS", "uppS"}.Select(Function(k) Number("00_ColorExt_" & k & "0")))
+    End Sub
+
+    <Fact>
     Public Sub LabelingExtractsColoursUnderItsOwnKeysAndBinaryForMonochrome()
         Dim colourPanel, binaryPanel As Boolean
         Call New HostSession(Filters(16) & "imageFormat00=3" & vbLf).Run(
