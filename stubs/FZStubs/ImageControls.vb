@@ -178,6 +178,9 @@ Namespace FZ_CustomControl
 
         Public Sub New()
             MyBase.New()
+            ' Kept where the designer puts it, at its size: not docked at the top as a ToolStrip is.
+            Dock = DockStyle.None
+            AutoSize = False
             Items.Add(New ToolStripButton("Zoom in", Nothing, Sub() Zoom(1 + ZoomRatio), "ZoomIn"))
             Items.Add(New ToolStripButton("Zoom out", Nothing, Sub() Zoom(1 / (1 + ZoomRatio)), "ZoomOut"))
             Items.Add(New ToolStripButton("Fit", Nothing, Sub() If ImageWindow IsNot Nothing Then ImageWindow.magnification = -1, "Fit"))
