@@ -145,6 +145,11 @@ Namespace FZ_CustomControl
             Return Not Loading AndAlso ctrl.FindForm() IsNot Nothing
         End Function
 
+        ''' <summary>A non-empty TextIdent shows the item's text for it; an empty one leaves Text as it is.</summary>
+        Friend Sub ShowText(ByVal ctrl As Control, ByVal textIdent As String)
+            If Not String.IsNullOrEmpty(textIdent) Then ctrl.Text = ProcItemForm.UnitDataForm.ItemText(textIdent)
+        End Sub
+
         ''' <summary>After a change: the control's RefreshWindow shows it.</summary>
         Friend Sub RefreshAfter(ByVal window As Control)
             If window IsNot Nothing Then window.Refresh()

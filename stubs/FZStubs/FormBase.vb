@@ -72,8 +72,13 @@ Namespace ProcItemForm
 
         Public unitNo As Integer = -1
 
-        ''' <summary>The item's language texts are not in hand, so the text of an ident is the ident.</summary>
+        ''' <summary>The item's text for the ident.</summary>
         Public Function GetText(ByVal ident As String) As String
+            Return ItemText(ident)
+        End Function
+
+        ''' <summary>The item's language texts are not in hand, so the text of an ident is the ident.</summary>
+        Friend Shared Function ItemText(ByVal ident As String) As String
             Return ident
         End Function
 

@@ -8,14 +8,24 @@ Namespace FZ_CustomControl
         Inherits Label
         Implements IUnitBound
 
+        Private textKey As String
         Private ident As String = ""
         Public Property DataType As DATATYPE
         Public Property UnitNo As Integer = -1
         Public Property RefreshWindow As Control
         Public Property StopChangeEvent As Boolean
-        Public Property TextIdent As String
         Public Property TransparentBackground As Boolean
         Public Property PasswordChar As Char
+
+        Public Property TextIdent As String
+            Get
+                Return textKey
+            End Get
+            Set(ByVal value As String)
+                textKey = value
+                UnitBinding.ShowText(Me, value)
+            End Set
+        End Property
 
         Public Property DataIdent As String
             Get
@@ -74,13 +84,23 @@ Namespace FZ_CustomControl
         Inherits CheckBox
         Implements IUnitBound
 
+        Private textKey As String
         Private ident As String = ""
         Public Property DataType As DATATYPE
         Public Property UnitNo As Integer = -1
         Public Property RefreshWindow As Control
-        Public Property TextIdent As String
         Public Property ValueOn As Integer = 1
         Public Property ValueOff As Integer = 0
+
+        Public Property TextIdent As String
+            Get
+                Return textKey
+            End Get
+            Set(ByVal value As String)
+                textKey = value
+                UnitBinding.ShowText(Me, value)
+            End Set
+        End Property
 
         Public Property DataIdent As String
             Get
@@ -125,13 +145,23 @@ Namespace FZ_CustomControl
         Inherits RadioButton
         Implements IUnitBound
 
+        Private textKey As String
         Private ident As String = ""
         Public Property DataType As DATATYPE
         Public Property UnitNo As Integer = -1
         Public Property RefreshWindow As Control
-        Public Property TextIdent As String
         Public Property TransparentBackground As Boolean
         Public Property Value As Integer
+
+        Public Property TextIdent As String
+            Get
+                Return textKey
+            End Get
+            Set(ByVal value As String)
+                textKey = value
+                UnitBinding.ShowText(Me, value)
+            End Set
+        End Property
 
         Public Property DataIdent As String
             Get
@@ -160,13 +190,23 @@ Namespace FZ_CustomControl
     Public Class GroupPanel
         Inherits Panel
 
+        Private textKey As String
         Private title As String = ""
         Private frame As Integer = 1
         Private frameColour As Color = Color.RoyalBlue
         Public Property TitleFont As Font = SystemFonts.DefaultFont
         Public Property TitleColor As Color = SystemColors.WindowText
-        Public Property TextIdent As String
         Public Property TransparentBackground As Boolean
+
+        Public Property TextIdent As String
+            Get
+                Return textKey
+            End Get
+            Set(ByVal value As String)
+                textKey = value
+                UnitBinding.ShowText(Me, value)
+            End Set
+        End Property
 
         Public Sub New()
             SetStyle(ControlStyles.ResizeRedraw, True)
@@ -218,12 +258,12 @@ Namespace FZ_CustomControl
     Public Class ImageButton
         Inherits Button
 
+        Private textKey As String
         Public Property DataIdent As String
         Public Property DataType As DATATYPE
         Public Property UnitNo As Integer = -1
         Public Property RefreshWindow As Control
         Public Property StopChangeEvent As Boolean
-        Public Property TextIdent As String
         Public Property TransparentBackground As Boolean
         Public Property ButtonStyle As ButtonStyle
         Public Property BorderColor As Color
@@ -233,6 +273,16 @@ Namespace FZ_CustomControl
         Public Property ImageDisabled As Image
         Public Property ImageEnabledOFF As Image
         Public Property ImageEnabledON As Image
+
+        Public Property TextIdent As String
+            Get
+                Return textKey
+            End Get
+            Set(ByVal value As String)
+                textKey = value
+                UnitBinding.ShowText(Me, value)
+            End Set
+        End Property
 
         Public Sub New()
             SetStyle(ControlStyles.Selectable, False)

@@ -50,6 +50,7 @@ Namespace FZ_CustomControl
         Inherits UserControl
         Implements IUnitBound
 
+        Private textKey As String
         Private ReadOnly idents As String()
         Private ReadOnly values As Double()
         ''' <summary>Upper limit of each value, where MaxValue is not it.</summary>
@@ -66,10 +67,19 @@ Namespace FZ_CustomControl
         Public Property UnitNo As Integer = -1
         Public Property RefreshWindow As Control
         Public Property StopChangeEvent As Boolean
-        Public Property TextIdent As String
         Public Property TransparentBackground As Boolean
         Public Property Interval As Integer
         Public Property PushMargin As Integer
+
+        Public Property TextIdent As String
+            Get
+                Return textKey
+            End Get
+            Set(ByVal value As String)
+                textKey = value
+                UnitBinding.ShowText(Me, value)
+            End Set
+        End Property
 
         Protected Sub New(ByVal count As Integer, Optional ByVal limits As Double() = Nothing)
             Me.limits = limits
