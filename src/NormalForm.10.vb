@@ -288,6 +288,7 @@ Partial Public Class NormalForm
             Return
         End If
         Me.nowFilterNo = newNo
+        btnPast.Enabled = False
         RefleshFilterList()
         RefleshMoveBtnStatus()
         imgMain.subNo = SUBNO_ORIGINAL_FILTERIMAGE + nowFilterNo * SUBNO_COMMON

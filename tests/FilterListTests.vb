@@ -119,20 +119,25 @@ Public Class FilterListTests
     End Sub
 
     <Fact>
-    Public Sub DraggingARowMovesItToWhereItIsDropped()
+    Public Sub DraggingARowMovesItToWhereItIsDroppedAndDropsAPendingCopy()
         Dim rows As String() = Nothing
+        Dim pasteEnabled As Boolean = True
         Call New HostSession().Run(
             Sub(form)
                 Dim list As ListView = Find(Of ListView)(form, "listFilter")
                 SelectRow(form, 0)
+                Click(form, "btnCopy")
                 Dim h As Integer = list.Items(0).Bounds.Height
                 Dim rowY As Func(Of Integer, Integer) = Function(row) h + 8 + row * h + h \ 2
                 Raise(list, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 20, rowY(0), 0))
                 Raise(list, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 20, rowY(2), 0))
                 Raise(list, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 20, rowY(2), 0))
                 rows = ListRows(form)
+                pasteEnabled = Find(Of ImageButton)(form, "btnPast").Enabled
             End Sub)
         Assert.Equal({"0|Binary|FilterEnableOFF", "1|Median|FilterEnableON", "2|"}, rows)
+        ' The copied number named the filter before the move, so paste is off again.
+        Assert.False(pasteEnabled)
         Assert.Equal(128, Number("00_Binary_lower"))
     End Sub
 
