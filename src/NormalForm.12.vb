@@ -555,8 +555,8 @@ Partial Public Class NormalForm
     ''' </summary>
     Private Sub RefleshCalcBitValue()
         ' Uses the combo indexes, not the stored kind. The value is disabled only for kind 1 with
-        ' mode index 0. Every other combination enables it.
-        If Calc_cbKind.SelectedIndex = 1 And Calc_cbMode.SelectedIndex = 0 Then
+        ' mode index 3 (NOT), which takes no operand. Every other combination enables it.
+        If Calc_cbKind.SelectedIndex = 1 And Calc_cbMode.SelectedIndex = 3 Then
             Calc_vsValue.Enabled = False
         Else
             Calc_vsValue.Enabled = True

@@ -460,9 +460,9 @@ Partial Public Class NormalForm
         Detector_grpAdvancedSetting.Location = New Point(Detector_grpAdvancedSetting.Location.X, 230)
         grpDetector.Controls.Add(Detector_lblOffset)
         grpDetector.Controls.Add(Detector_ssOffset)
-        ' Positions are offset from grpDetector's own X, so they move with the group.
-        Detector_lblOffset.Location = New Point(grpDetector.Location.X + 25, 160)
-        Detector_ssOffset.Location = New Point(grpDetector.Location.X + 101, 160)
+        ' Positions are relative to grpDetector, so they move with the group.
+        Detector_lblOffset.Location = New Point(25, 160)
+        Detector_ssOffset.Location = New Point(101, 160)
 
         Detector_ssThinningNum.Title = GetText("CircleThinningNum")
         ' The line panel sets -255 on the same slider, so this minimum must be reset on every

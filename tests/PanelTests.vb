@@ -143,13 +143,19 @@ Public Class PanelTests
     <Fact>
     Public Sub CalcKindSwitchesModesAndRangeAndMultiImgKindSwitchesTheModeKey()
         Dim shift As Object() = Nothing
+        Dim bitValue As Boolean() = Nothing
         Dim regionForTrans As Boolean
         Call New HostSession(Filters(19, 20)).Run(
             Sub(form)
                 Edit(form, 0)
                 Dim kind As ComboBoxEx = Find(Of ComboBoxEx)(form, "Calc_cbKind")
-                kind.SelectedIndex = 2
                 Dim value As ValueSetControl = Find(Of ValueSetControl)(form, "Calc_vsValue")
+                kind.SelectedIndex = 1
+                Find(Of ComboBoxEx)(form, "Calc_cbMode").SelectedIndex = 3
+                Dim withNot As Boolean = value.Enabled
+                Find(Of ComboBoxEx)(form, "Calc_cbMode").SelectedIndex = 0
+                bitValue = {withNot, value.Enabled}
+                kind.SelectedIndex = 2
                 shift = {Find(Of ComboBoxEx)(form, "Calc_cbMode").Items.Count, value.MinValue, value.MaxValue, Find(Of LimitSlider)(form, "Calc_lsRegion").Visible}
                 Find(Of ComboBoxEx)(form, "Calc_cbMode").SelectedIndex = 1
                 kind.SelectedIndex = 3
@@ -160,6 +166,8 @@ Public Class PanelTests
                 Find(Of ComboBoxEx)(form, "MultiImg_cbMode").SelectedIndex = 2
                 Find(Of ComboBoxEx)(form, "cmbTargetImage2").SelectedIndex = 1
             End Sub)
+        ' NOT takes no operand; AND does.
+        Assert.Equal({False, True}, bitValue)
         Assert.Equal(New Object() {2, 1.0, 8.0, False}, shift)
         Assert.True(regionForTrans)
         Assert.Equal(1, Number("00_Calc_shiftMode"))
@@ -262,6 +270,7 @@ Public Class PanelTests
     Public Sub DetectorPanelsShowTheirOwnControlsAndSizeTextsFollowTheSlider()
         Dim line As Boolean() = Nothing
         Dim circle As Boolean() = Nothing
+        Dim offsetX As Integer
         Dim sizes As String() = Nothing
         Call New HostSession(Filters(27, 28, 29, 30)).Run(
             Sub(form)
@@ -271,6 +280,7 @@ Public Class PanelTests
                 Click(form, "btnPanelOK")
                 Edit(form, 1)
                 circle = {Find(Of GroupPanel)(form, "Detector_grpDirectionSelect").Visible, Find(Of SliderSet)(form, "Detector_ssThinningNum").Visible}
+                offsetX = Find(Of SliderSet)(form, "Detector_ssOffset").Left
                 Click(form, "btnPanelOK")
                 Edit(form, 2)
                 Find(Of SliderSet)(form, "Guided_ssFilterSize").Measurement = 2
@@ -283,6 +293,8 @@ Public Class PanelTests
         Assert.Equal({True, False}, line)
         Assert.Equal(1, Number("00_LineDetector_direction"))
         Assert.Equal({False, True}, circle)
+        ' The offset row moved into grpDetector sits at its own place there, not shifted by the group's X.
+        Assert.Equal(101, offsetX)
         Assert.Equal({"7 X 7", "11 X 11"}, sizes)
         Assert.Equal(2, Number("02_Log_filterSize"))
         Assert.Equal(4, Number("03_Guided_filterSize"))
