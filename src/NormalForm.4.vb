@@ -162,7 +162,7 @@ Partial Public Class NormalForm
         'Detector_ssGain
         '
         Me.Detector_ssGain.DataIdent = "gain"
-        Me.Detector_ssGain.DataType = FZ_CustomControl.DATATYPE.INTEGER
+        Me.Detector_ssGain.DataType = FZ_CustomControl.DATATYPE.Double
         Me.Detector_ssGain.DecimalDigits = 1
         Me.Detector_ssGain.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
         Me.Detector_ssGain.Interval = 1

@@ -258,7 +258,7 @@ Partial Public Class NormalForm
         'Defect_ssGain
         '
         Me.Defect_ssGain.DataIdent = "gain_double"
-        Me.Defect_ssGain.DataType = FZ_CustomControl.DATATYPE.INTEGER
+        Me.Defect_ssGain.DataType = FZ_CustomControl.DATATYPE.Double
         Me.Defect_ssGain.DecimalDigits = 1
         Me.Defect_ssGain.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
         Me.Defect_ssGain.Interval = 10
