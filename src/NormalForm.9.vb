@@ -208,6 +208,10 @@ Partial Public Class NormalForm
                         Exit For
                     End If
                 Next
+                ' No item matches: the first one, as for the first source image.
+                If False = flglgImg2 Then
+                    cbUnitImage2.SelectedIndex = 0
+                End If
 
             Case "Defect"
 
