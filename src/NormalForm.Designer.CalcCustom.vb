@@ -4,7 +4,7 @@ Partial Public Class NormalForm
     Inherits ProcItemForm.ProcItemForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeCalcCustom()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(NormalForm))
         Me.Labeling_lblMinNum2.RefreshWindow = Nothing
         Me.Labeling_lblMinNum2.Size = New System.Drawing.Size(106, 19)

@@ -2,7 +2,7 @@ Partial Public Class NormalForm
     Inherits ProcItemForm.ProcItemForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeColorGrayLabeling()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(NormalForm))
         Me.lblFilterResultImage1.UnitNo = -1
         '

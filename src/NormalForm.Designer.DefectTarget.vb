@@ -2,7 +2,7 @@ Partial Public Class NormalForm
     Inherits ProcItemForm.ProcItemForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeDefectTarget()
 
         '均等エンファシス
         Me.EvenEmpha_lbl2.Size = New System.Drawing.Size(250, 21)

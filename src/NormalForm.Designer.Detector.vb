@@ -2,7 +2,7 @@ Partial Public Class NormalForm
     Inherits ProcItemForm.ProcItemForm
 
 #Region " Windows フォーム デザイナで生成されたコード "
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart2()
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeDetector()
 
         '
         'Detector_valThinningNum

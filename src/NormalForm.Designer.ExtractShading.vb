@@ -6,7 +6,7 @@ Partial Public Class NormalForm
     'Windows フォーム デザイナを使用して変更できます。  
     'コード エディタでは変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart6()
+    Private Sub InitializeExtractShading()
 
         '
         'Custom_lblCount

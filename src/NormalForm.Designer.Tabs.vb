@@ -8,7 +8,7 @@ Partial Public Class NormalForm
 
 #Region " デザイナ項目 "
 	<System.Diagnostics.DebuggerStepThrough()> _
-	Private Sub InitializeComponentPart8()
+	Private Sub InitializeTabs()
 		Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(NormalForm))
 		'
 		'normal_valFilterCount

@@ -831,13 +831,13 @@ Partial Public Class NormalForm
         Me.Detector_valThinningNum.RefreshWindow = Me.imgMain
         Me.Detector_valThinningNum.Size = New System.Drawing.Size(166, 25)
         Me.Detector_valThinningNum.StopChangeEvent = True
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
-        Me.InitializeComponentPart5()
-        Me.InitializeComponentPart6()
-        Me.InitializeComponentPart7()
-        Me.InitializeComponentPart8()
+        Me.InitializeDetector()
+        Me.InitializeDefectTarget()
+        Me.InitializeColorGrayLabeling()
+        Me.InitializeCalcCustom()
+        Me.InitializeExtractShading()
+        Me.InitializeFilterList()
+        Me.InitializeTabs()
     End Sub
 
 End Class
