@@ -243,7 +243,7 @@ Partial Public Class NormalForm
         Me.Labeling_lblNumber.Name = "Labeling_lblNumber"
         Me.Labeling_lblNumber.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Labeling_lblNumber.RefreshWindow = Nothing
-        Me.Labeling_lblNumber.Size = New System.Drawing.Size(168, MaxFilterNum)
+        Me.Labeling_lblNumber.Size = New System.Drawing.Size(168, 16)
         Me.Labeling_lblNumber.StopChangeEvent = True
         Me.Labeling_lblNumber.TabIndex = 61
         Me.Labeling_lblNumber.Text = "ラベル番号:"
@@ -285,7 +285,7 @@ Partial Public Class NormalForm
         Me.grpCalc.FrameWidth = 2
         Me.grpCalc.Location = New System.Drawing.Point(333, 84)
         Me.grpCalc.Name = "grpCalc"
-        Me.grpCalc.Size = New System.Drawing.Size(366, PanelDisplaySettingY)
+        Me.grpCalc.Size = New System.Drawing.Size(366, 524)
         Me.grpCalc.TabIndex = 20
         Me.grpCalc.TextIdent = "Calc"
         Me.grpCalc.TitleColor = System.Drawing.SystemColors.WindowText
@@ -300,7 +300,7 @@ Partial Public Class NormalForm
         Me.Calc_lblRegion.Name = "Calc_lblRegion"
         Me.Calc_lblRegion.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Calc_lblRegion.RefreshWindow = Nothing
-        Me.Calc_lblRegion.Size = New System.Drawing.Size(120, MaxFilterNum)
+        Me.Calc_lblRegion.Size = New System.Drawing.Size(120, 16)
         Me.Calc_lblRegion.StopChangeEvent = True
         Me.Calc_lblRegion.TabIndex = 27
         Me.Calc_lblRegion.Text = "マスクサイズ："
@@ -363,7 +363,7 @@ Partial Public Class NormalForm
         Me.Calc_lblValue.Name = "Calc_lblValue"
         Me.Calc_lblValue.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Calc_lblValue.RefreshWindow = Nothing
-        Me.Calc_lblValue.Size = New System.Drawing.Size(120, MaxFilterNum)
+        Me.Calc_lblValue.Size = New System.Drawing.Size(120, 16)
         Me.Calc_lblValue.StopChangeEvent = True
         Me.Calc_lblValue.TabIndex = 24
         Me.Calc_lblValue.Text = "マスクサイズ："
@@ -398,7 +398,7 @@ Partial Public Class NormalForm
         Me.Calc_lblMode.Name = "Calc_lblMode"
         Me.Calc_lblMode.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Calc_lblMode.RefreshWindow = Nothing
-        Me.Calc_lblMode.Size = New System.Drawing.Size(160, MaxFilterNum)
+        Me.Calc_lblMode.Size = New System.Drawing.Size(160, 16)
         Me.Calc_lblMode.StopChangeEvent = True
         Me.Calc_lblMode.TabIndex = 6
         Me.Calc_lblMode.Text = "マスクサイズ："
@@ -413,7 +413,7 @@ Partial Public Class NormalForm
         Me.Calc_lblKind.Name = "Calc_lblKind"
         Me.Calc_lblKind.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Calc_lblKind.RefreshWindow = Nothing
-        Me.Calc_lblKind.Size = New System.Drawing.Size(150, MaxFilterNum)
+        Me.Calc_lblKind.Size = New System.Drawing.Size(150, 16)
         Me.Calc_lblKind.StopChangeEvent = True
         Me.Calc_lblKind.TabIndex = 5
         Me.Calc_lblKind.Text = "回数："
@@ -437,7 +437,7 @@ Partial Public Class NormalForm
         Me.grpCustom.FrameWidth = 2
         Me.grpCustom.Location = New System.Drawing.Point(600, 84)
         Me.grpCustom.Name = "grpCustom"
-        Me.grpCustom.Size = New System.Drawing.Size(366, PanelDisplaySettingY)
+        Me.grpCustom.Size = New System.Drawing.Size(366, 524)
         Me.grpCustom.TabIndex = 21
         Me.grpCustom.TextIdent = "FilteringSet"
         Me.grpCustom.TitleColor = System.Drawing.SystemColors.WindowText
@@ -560,7 +560,7 @@ Partial Public Class NormalForm
         Me.Custom_lblDiv.Name = "Custom_lblDiv"
         Me.Custom_lblDiv.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Custom_lblDiv.RefreshWindow = Nothing
-        Me.Custom_lblDiv.Size = New System.Drawing.Size(120, MaxFilterNum)
+        Me.Custom_lblDiv.Size = New System.Drawing.Size(120, 16)
         Me.Custom_lblDiv.StopChangeEvent = True
         Me.Custom_lblDiv.TabIndex = 26
         Me.Custom_lblDiv.Text = "マスクサイズ："
@@ -638,7 +638,7 @@ Partial Public Class NormalForm
         Me.Custom_lblFilter.Name = "Custom_lblFilter"
         Me.Custom_lblFilter.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Custom_lblFilter.RefreshWindow = Nothing
-        Me.Custom_lblFilter.Size = New System.Drawing.Size(120, MaxFilterNum)
+        Me.Custom_lblFilter.Size = New System.Drawing.Size(120, 16)
         Me.Custom_lblFilter.StopChangeEvent = True
         Me.Custom_lblFilter.TabIndex = 6
         Me.Custom_lblFilter.Text = "マスクサイズ："
@@ -653,6 +653,6 @@ Partial Public Class NormalForm
         Me.Custom_lblCount.Name = "Custom_lblCount"
         Me.Custom_lblCount.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Custom_lblCount.RefreshWindow = Nothing
-        Me.Custom_lblCount.Size = New System.Drawing.Size(95, MaxFilterNum)
+        Me.Custom_lblCount.Size = New System.Drawing.Size(95, 16)
     End Sub
 End Class

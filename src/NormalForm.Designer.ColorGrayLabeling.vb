@@ -15,7 +15,7 @@ Partial Public Class NormalForm
         Me.lblSaveReduceImage1.Name = "lblSaveReduceImage1"
         Me.lblSaveReduceImage1.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.lblSaveReduceImage1.RefreshWindow = Nothing
-        Me.lblSaveReduceImage1.Size = New System.Drawing.Size(136, MaxFilterNum)
+        Me.lblSaveReduceImage1.Size = New System.Drawing.Size(136, 16)
         Me.lblSaveReduceImage1.StopChangeEvent = True
         Me.lblSaveReduceImage1.TabIndex = 14
         Me.lblSaveReduceImage1.Text = "別ユニット画像"
@@ -73,7 +73,7 @@ Partial Public Class NormalForm
         Me.grpColorGray.FrameWidth = 2
         Me.grpColorGray.Location = New System.Drawing.Point(349, 100)
         Me.grpColorGray.Name = "grpColorGray"
-        Me.grpColorGray.Size = New System.Drawing.Size(366, PanelDisplaySettingY)
+        Me.grpColorGray.Size = New System.Drawing.Size(366, 524)
         Me.grpColorGray.TabIndex = 18
         Me.grpColorGray.TextIdent = "ColorGray"
         Me.grpColorGray.TitleColor = System.Drawing.SystemColors.WindowText
@@ -410,7 +410,7 @@ Partial Public Class NormalForm
         Me.Labeling_rdoNeighborhoodMode8.DataIdent = "neighborhoodMode"
         Me.Labeling_rdoNeighborhoodMode8.DataType = FZ_CustomControl.DATATYPE.NUMBER
         Me.Labeling_rdoNeighborhoodMode8.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-        Me.Labeling_rdoNeighborhoodMode8.Location = New System.Drawing.Point(PanelTargetY2, 44)
+        Me.Labeling_rdoNeighborhoodMode8.Location = New System.Drawing.Point(228, 44)
         Me.Labeling_rdoNeighborhoodMode8.Name = "Labeling_rdoNeighborhoodMode8"
         Me.Labeling_rdoNeighborhoodMode8.RefreshWindow = Me.imgMain
         Me.Labeling_rdoNeighborhoodMode8.Size = New System.Drawing.Size(115, 22)
@@ -448,7 +448,7 @@ Partial Public Class NormalForm
         Me.Labeling_lblNeighborhoodMode.Name = "Labeling_lblNeighborhoodMode"
         Me.Labeling_lblNeighborhoodMode.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Labeling_lblNeighborhoodMode.RefreshWindow = Nothing
-        Me.Labeling_lblNeighborhoodMode.Size = New System.Drawing.Size(122, MaxFilterNum)
+        Me.Labeling_lblNeighborhoodMode.Size = New System.Drawing.Size(122, 16)
         Me.Labeling_lblNeighborhoodMode.StopChangeEvent = True
         Me.Labeling_lblNeighborhoodMode.TabIndex = 95
         Me.Labeling_lblNeighborhoodMode.Text = "処理モード :"
@@ -546,7 +546,7 @@ Partial Public Class NormalForm
         Me.Labeling_cbOutput.Name = "Labeling_cbOutput"
         Me.Labeling_cbOutput.RefreshWindow = Me.imgMain
         Me.Labeling_cbOutput.Size = New System.Drawing.Size(192, 21)
-        Me.Labeling_cbOutput.TabIndex = GrpDisplayY2
+        Me.Labeling_cbOutput.TabIndex = 90
         Me.Labeling_cbOutput.UnitNo = -1
         '
         'Labeling_lblOutput
@@ -576,7 +576,7 @@ Partial Public Class NormalForm
         Me.Labeling_lblCond.Name = "Labeling_lblCond"
         Me.Labeling_lblCond.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Labeling_lblCond.RefreshWindow = Nothing
-        Me.Labeling_lblCond.Size = New System.Drawing.Size(168, MaxFilterNum)
+        Me.Labeling_lblCond.Size = New System.Drawing.Size(168, 16)
         Me.Labeling_lblCond.StopChangeEvent = True
         Me.Labeling_lblCond.TabIndex = 88
         Me.Labeling_lblCond.Text = "ラベル最大数:"
@@ -594,7 +594,7 @@ Partial Public Class NormalForm
         Me.LabelEx2.Name = "LabelEx2"
         Me.LabelEx2.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.LabelEx2.RefreshWindow = Nothing
-        Me.LabelEx2.Size = New System.Drawing.Size(168, MaxFilterNum)
+        Me.LabelEx2.Size = New System.Drawing.Size(168, 16)
         Me.LabelEx2.StopChangeEvent = True
         Me.LabelEx2.TabIndex = 87
         Me.LabelEx2.Text = "ラベル最大数:"
@@ -610,7 +610,7 @@ Partial Public Class NormalForm
         Me.Labeling_cbExt3.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.Labeling_cbExt3.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
         Me.Labeling_cbExt3.Items.AddRange(New Object() {"##NonSelected", "##Area", "##GravityX", "##GravityY", "##EllipticAxisRa", "##EllipticAxisRb", "##EllipticAxisRatio", "##SmallestRectWidth", "##SmallestRectHeight", "##SmallestRectCol1", "##SmallestRectRow1"})
-        Me.Labeling_cbExt3.Location = New System.Drawing.Point(MaxFilterNum, 341)
+        Me.Labeling_cbExt3.Location = New System.Drawing.Point(16, 341)
         Me.Labeling_cbExt3.Name = "Labeling_cbExt3"
         Me.Labeling_cbExt3.RefreshWindow = Me.imgMain
         Me.Labeling_cbExt3.Size = New System.Drawing.Size(165, 21)
@@ -624,7 +624,7 @@ Partial Public Class NormalForm
         Me.Labeling_cbExt2.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.Labeling_cbExt2.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
         Me.Labeling_cbExt2.Items.AddRange(New Object() {"##NonSelected", "##Area", "##GravityX", "##GravityY", "##EllipticAxisRa", "##EllipticAxisRb", "##EllipticAxisRatio", "##SmallestRectWidth", "##SmallestRectHeight", "##SmallestRectCol1", "##SmallestRectRow1"})
-        Me.Labeling_cbExt2.Location = New System.Drawing.Point(MaxFilterNum, 262)
+        Me.Labeling_cbExt2.Location = New System.Drawing.Point(16, 262)
         Me.Labeling_cbExt2.Name = "Labeling_cbExt2"
         Me.Labeling_cbExt2.RefreshWindow = Me.imgMain
         Me.Labeling_cbExt2.Size = New System.Drawing.Size(165, 21)
@@ -638,7 +638,7 @@ Partial Public Class NormalForm
         Me.Labeling_cbExt1.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.Labeling_cbExt1.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
         Me.Labeling_cbExt1.Items.AddRange(New Object() {"##NonSelected", "##Area", "##GravityX", "##GravityY", "##EllipticAxisRa", "##EllipticAxisRb", "##EllipticAxisRatio", "##SmallestRectWidth", "##SmallestRectHeight", "##SmallestRectCol1", "##SmallestRectRow1"})
-        Me.Labeling_cbExt1.Location = New System.Drawing.Point(MaxFilterNum, 182)
+        Me.Labeling_cbExt1.Location = New System.Drawing.Point(16, 182)
         Me.Labeling_cbExt1.Name = "Labeling_cbExt1"
         Me.Labeling_cbExt1.RefreshWindow = Me.imgMain
         Me.Labeling_cbExt1.Size = New System.Drawing.Size(165, 21)

@@ -246,8 +246,8 @@ Partial Public Class NormalForm
         Me.grpDefect.FrameWidth = 2
         Me.grpDefect.Location = New System.Drawing.Point(338, 89)
         Me.grpDefect.Name = "grpDefect"
-        Me.grpDefect.Size = New System.Drawing.Size(366, PanelDisplaySettingY)
-        Me.grpDefect.TabIndex = MaxFilterNum
+        Me.grpDefect.Size = New System.Drawing.Size(366, 524)
+        Me.grpDefect.TabIndex = 16
         Me.grpDefect.TextIdent = "Defect"
         Me.grpDefect.TitleColor = System.Drawing.Color.Black
         Me.grpDefect.TitleFont = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
@@ -727,7 +727,7 @@ Partial Public Class NormalForm
         Me.LabelEx3.Name = "LabelEx3"
         Me.LabelEx3.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.LabelEx3.RefreshWindow = Nothing
-        Me.LabelEx3.Size = New System.Drawing.Size(136, MaxFilterNum)
+        Me.LabelEx3.Size = New System.Drawing.Size(136, 16)
         Me.LabelEx3.StopChangeEvent = True
         Me.LabelEx3.TabIndex = 21
         Me.LabelEx3.Text = "別ユニット画像"
@@ -754,7 +754,7 @@ Partial Public Class NormalForm
         Me.LabelEx4.DataIdent = ""
         Me.LabelEx4.DataType = FZ_CustomControl.DATATYPE.INVALID
         Me.LabelEx4.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-        Me.LabelEx4.Location = New System.Drawing.Point(13, PanelSettingY1)
+        Me.LabelEx4.Location = New System.Drawing.Point(13, 129)
         Me.LabelEx4.Name = "LabelEx4"
         Me.LabelEx4.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.LabelEx4.RefreshWindow = Nothing
@@ -791,7 +791,7 @@ Partial Public Class NormalForm
         Me.lblFilterResultImage1.RefreshWindow = Nothing
         Me.lblFilterResultImage1.Size = New System.Drawing.Size(135, 15)
         Me.lblFilterResultImage1.StopChangeEvent = True
-        Me.lblFilterResultImage1.TabIndex = MaxFilterNum
+        Me.lblFilterResultImage1.TabIndex = 16
         Me.lblFilterResultImage1.Text = "フィルタ後画像"
         Me.lblFilterResultImage1.TextAlign = System.Drawing.ContentAlignment.TopLeft
         Me.lblFilterResultImage1.TextIdent = "lblFilterResultImage"

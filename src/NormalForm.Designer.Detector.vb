@@ -418,7 +418,7 @@ Partial Public Class NormalForm
         Me.Detector_rdoDirAll.Location = New System.Drawing.Point(7, 21)
         Me.Detector_rdoDirAll.Name = "Detector_rdoDirAll"
         Me.Detector_rdoDirAll.RefreshWindow = Me.imgMain
-        Me.Detector_rdoDirAll.Size = New System.Drawing.Size(PanelSettingY1, 22)
+        Me.Detector_rdoDirAll.Size = New System.Drawing.Size(129, 22)
         Me.Detector_rdoDirAll.TabIndex = 1
         Me.Detector_rdoDirAll.TabStop = True
         Me.Detector_rdoDirAll.Text = "全方向"
@@ -435,7 +435,7 @@ Partial Public Class NormalForm
         Me.grpEvenEmpha.FrameWidth = 2
         Me.grpEvenEmpha.Location = New System.Drawing.Point(357, 108)
         Me.grpEvenEmpha.Name = "grpEvenEmpha"
-        Me.grpEvenEmpha.Size = New System.Drawing.Size(366, PanelDisplaySettingY)
+        Me.grpEvenEmpha.Size = New System.Drawing.Size(366, 524)
         Me.grpEvenEmpha.TabIndex = 15
         Me.grpEvenEmpha.TextIdent = "EvenEmpha"
         Me.grpEvenEmpha.TitleColor = System.Drawing.SystemColors.WindowText

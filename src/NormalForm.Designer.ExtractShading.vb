@@ -169,7 +169,7 @@ Partial Public Class NormalForm
         Me.Extract_btnClear.ImageDisabled = Nothing
         Me.Extract_btnClear.ImageEnabledOFF = Nothing
         Me.Extract_btnClear.ImageEnabledON = Nothing
-        Me.Extract_btnClear.Location = New System.Drawing.Point(PanelSettingY2, 339)
+        Me.Extract_btnClear.Location = New System.Drawing.Point(234, 339)
         Me.Extract_btnClear.Name = "Extract_btnClear"
         Me.Extract_btnClear.RefreshWindow = Nothing
         Me.Extract_btnClear.Size = New System.Drawing.Size(83, 24)
@@ -220,7 +220,7 @@ Partial Public Class NormalForm
         Me.Extract_lblBack.Name = "Extract_lblBack"
         Me.Extract_lblBack.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Extract_lblBack.RefreshWindow = Nothing
-        Me.Extract_lblBack.Size = New System.Drawing.Size(PanelTargetY1, 18)
+        Me.Extract_lblBack.Size = New System.Drawing.Size(123, 18)
         Me.Extract_lblBack.StopChangeEvent = True
         Me.Extract_lblBack.TabIndex = 78
         Me.Extract_lblBack.Text = "背景色 :"
@@ -252,7 +252,7 @@ Partial Public Class NormalForm
         Me.Extract_lblFill.Name = "Extract_lblFill"
         Me.Extract_lblFill.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Extract_lblFill.RefreshWindow = Nothing
-        Me.Extract_lblFill.Size = New System.Drawing.Size(PanelTargetY1, 20)
+        Me.Extract_lblFill.Size = New System.Drawing.Size(123, 20)
         Me.Extract_lblFill.StopChangeEvent = True
         Me.Extract_lblFill.TabIndex = 72
         Me.Extract_lblFill.Text = "塗りつぶし処理 :"
@@ -387,7 +387,7 @@ Partial Public Class NormalForm
         Me.grpShading.FrameWidth = 2
         Me.grpShading.Location = New System.Drawing.Point(325, 76)
         Me.grpShading.Name = "grpShading"
-        Me.grpShading.Size = New System.Drawing.Size(366, PanelDisplaySettingY)
+        Me.grpShading.Size = New System.Drawing.Size(366, 524)
         Me.grpShading.TabIndex = 23
         Me.grpShading.TextIdent = "filtShading"
         Me.grpShading.TitleColor = System.Drawing.SystemColors.WindowText
@@ -644,7 +644,7 @@ Partial Public Class NormalForm
         Me.grpHalation.FrameWidth = 2
         Me.grpHalation.Location = New System.Drawing.Point(500, 200)
         Me.grpHalation.Name = "grpHalation"
-        Me.grpHalation.Size = New System.Drawing.Size(366, PanelDisplaySettingY)
+        Me.grpHalation.Size = New System.Drawing.Size(366, 524)
         Me.grpHalation.TabIndex = 24
         Me.grpHalation.TextIdent = "Halation"
         Me.grpHalation.TitleColor = System.Drawing.SystemColors.WindowText
@@ -658,7 +658,7 @@ Partial Public Class NormalForm
         Me.Halation_lblGray.DataIdent = ""
         Me.Halation_lblGray.DataType = FZ_CustomControl.DATATYPE.STRING_TYPE
         Me.Halation_lblGray.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-        Me.Halation_lblGray.Location = New System.Drawing.Point(MaxFilterNum, 20)
+        Me.Halation_lblGray.Location = New System.Drawing.Point(16, 20)
         Me.Halation_lblGray.Name = "Halation_lblGray"
         Me.Halation_lblGray.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Halation_lblGray.RefreshWindow = Nothing

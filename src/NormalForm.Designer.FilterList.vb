@@ -98,7 +98,7 @@ Partial Public Class NormalForm
         '
         Halation_rbInd.DataIdent = "Halation_colorMode"
         Halation_rbInd.DataType = FZ_CustomControl.DATATYPE.DATATYPE_INTEGER
-        Halation_rbInd.Location = New System.Drawing.Point(MaxFilterNum, 133)
+        Halation_rbInd.Location = New System.Drawing.Point(16, 133)
         Halation_rbInd.Name = "Halation_rbInd"
         Halation_rbInd.RefreshWindow = Me.imgMain    '追加Ver2.0. Ver2.5.3②
         Halation_rbInd.Size = New System.Drawing.Size(125, 21)
@@ -113,7 +113,7 @@ Partial Public Class NormalForm
         '
         Halation_rbCommon.DataIdent = "Halation_colorMode"
         Halation_rbCommon.DataType = FZ_CustomControl.DATATYPE.DATATYPE_INTEGER
-        Halation_rbCommon.Location = New System.Drawing.Point(MaxFilterNum, 20)
+        Halation_rbCommon.Location = New System.Drawing.Point(16, 20)
         Halation_rbCommon.Name = "Halation_rbCommon"
         Halation_rbCommon.RefreshWindow = Me.imgMain    '追加Ver2.0. Ver2.5.3②
         Halation_rbCommon.Size = New System.Drawing.Size(112, 21)
@@ -253,7 +253,7 @@ Partial Public Class NormalForm
         Me.btnCopy.RefreshWindow = Nothing
         Me.btnCopy.Size = New System.Drawing.Size(80, 40)
         Me.btnCopy.StopChangeEvent = True
-        Me.btnCopy.TabIndex = WM_SETREDRAW
+        Me.btnCopy.TabIndex = 11
         Me.btnCopy.Text = "コピー"
         Me.btnCopy.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.btnCopy.TextIdent = "btnCopy"
@@ -433,7 +433,7 @@ Partial Public Class NormalForm
         Me.grpEven.FrameWidth = 2
         Me.grpEven.Location = New System.Drawing.Point(800, 117)
         Me.grpEven.Name = "grpEven"
-        Me.grpEven.Size = New System.Drawing.Size(366, PanelDisplaySettingY)
+        Me.grpEven.Size = New System.Drawing.Size(366, 524)
         Me.grpEven.TabIndex = 26
         Me.grpEven.TextIdent = "ColorEven"
         Me.grpEven.TitleColor = System.Drawing.SystemColors.WindowText
@@ -607,7 +607,7 @@ Partial Public Class NormalForm
         Me.Even_csColor1.GG = 0
         Me.Even_csColor1.GR = 0
         Me.Even_csColor1.ImageWindow = Me.imgMain
-        Me.Even_csColor1.Location = New System.Drawing.Point(101, MaxFilterNum)
+        Me.Even_csColor1.Location = New System.Drawing.Point(101, 16)
         Me.Even_csColor1.Name = "Even_csColor1"
         Me.Even_csColor1.R = 0
         Me.Even_csColor1.RefreshWindow = Me.imgMain    '追加Ver2.0. Ver2.5.3②
@@ -688,7 +688,7 @@ Partial Public Class NormalForm
         Me.Binary_cbInvert.DataIdent = "areaInv"
         Me.Binary_cbInvert.DataType = FZ_CustomControl.DATATYPE.DATATYPE_INTEGER
         Me.Binary_cbInvert.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-        Me.Binary_cbInvert.Location = New System.Drawing.Point(MaxFilterNum, 279)
+        Me.Binary_cbInvert.Location = New System.Drawing.Point(16, 279)
         Me.Binary_cbInvert.Name = "Binary_cbInvert"
         Me.Binary_cbInvert.RefreshWindow = Me.imgMain    '追加Ver2.0. Ver2.5.3②
         Me.Binary_cbInvert.Size = New System.Drawing.Size(165, 22)
@@ -753,7 +753,7 @@ Partial Public Class NormalForm
         Me.MultiImg_lblMode.Name = "MultiImg_lblMode"
         Me.MultiImg_lblMode.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.MultiImg_lblMode.RefreshWindow = Nothing
-        Me.MultiImg_lblMode.Size = New System.Drawing.Size(160, MaxFilterNum)
+        Me.MultiImg_lblMode.Size = New System.Drawing.Size(160, 16)
         Me.MultiImg_lblMode.StopChangeEvent = True
         Me.MultiImg_lblMode.TabIndex = 6
         Me.MultiImg_lblMode.Text = "マスクサイズ："
@@ -771,7 +771,7 @@ Partial Public Class NormalForm
         Me.MultiImg_lblKind.Name = "MultiImg_lblKind"
         Me.MultiImg_lblKind.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.MultiImg_lblKind.RefreshWindow = Nothing
-        Me.MultiImg_lblKind.Size = New System.Drawing.Size(150, MaxFilterNum)
+        Me.MultiImg_lblKind.Size = New System.Drawing.Size(150, 16)
         Me.MultiImg_lblKind.StopChangeEvent = True
         Me.MultiImg_lblKind.TabIndex = 5
         Me.MultiImg_lblKind.Text = "回数："
@@ -792,7 +792,7 @@ Partial Public Class NormalForm
         Me.grpNormal.FrameWidth = 2
         Me.grpNormal.Location = New System.Drawing.Point(400, 87)
         Me.grpNormal.Name = "grpNormal"
-        Me.grpNormal.Size = New System.Drawing.Size(366, PanelDisplaySettingY)
+        Me.grpNormal.Size = New System.Drawing.Size(366, 524)
         Me.grpNormal.TabIndex = 29
         Me.grpNormal.TextIdent = "FilteringSet"
         Me.grpNormal.TitleColor = System.Drawing.SystemColors.WindowText

@@ -37,7 +37,7 @@ Partial Public Class NormalForm
 		Me.normal_rdoMask55.Location = New System.Drawing.Point(285, 55)
 		Me.normal_rdoMask55.Name = "normal_rdoMask55"
 		Me.normal_rdoMask55.RefreshWindow = Me.imgMain
-		Me.normal_rdoMask55.Size = New System.Drawing.Size(67, MaxFilterNum)
+		Me.normal_rdoMask55.Size = New System.Drawing.Size(67, 16)
 		Me.normal_rdoMask55.TabIndex = 13
 		Me.normal_rdoMask55.TabStop = True
 		Me.normal_rdoMask55.Tag = "_Normal_maskSize"
@@ -81,7 +81,7 @@ Partial Public Class NormalForm
 		Me.normal_rdoMask33.Location = New System.Drawing.Point(186, 55)
 		Me.normal_rdoMask33.Name = "normal_rdoMask33"
 		Me.normal_rdoMask33.RefreshWindow = Me.imgMain
-		Me.normal_rdoMask33.Size = New System.Drawing.Size(63, MaxFilterNum)
+		Me.normal_rdoMask33.Size = New System.Drawing.Size(63, 16)
 		Me.normal_rdoMask33.TabIndex = 12
 		Me.normal_rdoMask33.TabStop = True
 		Me.normal_rdoMask33.Tag = "_Normal_maskSize"
@@ -100,7 +100,7 @@ Partial Public Class NormalForm
 		Me.lblMaskSize.Name = "lblMaskSize"
 		Me.lblMaskSize.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
 		Me.lblMaskSize.RefreshWindow = Nothing
-		Me.lblMaskSize.Size = New System.Drawing.Size(120, MaxFilterNum)
+		Me.lblMaskSize.Size = New System.Drawing.Size(120, 16)
 		Me.lblMaskSize.StopChangeEvent = True
 		Me.lblMaskSize.TabIndex = 6
 		Me.lblMaskSize.Text = "マスクサイズ："
@@ -118,7 +118,7 @@ Partial Public Class NormalForm
 		Me.lblTimes.Name = "lblTimes"
 		Me.lblTimes.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
 		Me.lblTimes.RefreshWindow = Nothing
-		Me.lblTimes.Size = New System.Drawing.Size(95, MaxFilterNum)
+		Me.lblTimes.Size = New System.Drawing.Size(95, 16)
 		Me.lblTimes.StopChangeEvent = True
 		Me.lblTimes.TabIndex = 5
 		Me.lblTimes.Text = "回数："
@@ -154,7 +154,7 @@ Partial Public Class NormalForm
 		Me.lblthrFreese.RefreshWindow = Nothing
 		Me.lblthrFreese.Size = New System.Drawing.Size(194, 15)
 		Me.lblthrFreese.StopChangeEvent = True
-		Me.lblthrFreese.TabIndex = WM_SETREDRAW
+		Me.lblthrFreese.TabIndex = 11
 		Me.lblthrFreese.Text = "フリーズ画像を表示中"
 		Me.lblthrFreese.TextAlign = System.Drawing.ContentAlignment.TopLeft
 		Me.lblthrFreese.TextIdent = ""
@@ -174,7 +174,7 @@ Partial Public Class NormalForm
 		Me.btnDispChange.ImageDisabled = Nothing
 		Me.btnDispChange.ImageEnabledOFF = Nothing
 		Me.btnDispChange.ImageEnabledON = Nothing
-		Me.btnDispChange.Location = New System.Drawing.Point(PanelSettingY2, 20)
+		Me.btnDispChange.Location = New System.Drawing.Point(234, 20)
 		Me.btnDispChange.Name = "btnDispChange"
 		Me.btnDispChange.RefreshWindow = Nothing
 		Me.btnDispChange.Size = New System.Drawing.Size(111, 40)
@@ -362,7 +362,7 @@ Partial Public Class NormalForm
 		Me.cbOutImage3.Location = New System.Drawing.Point(3, 101)
 		Me.cbOutImage3.Name = "cbOutImage3"
 		Me.cbOutImage3.RefreshWindow = Me.imgMain
-		Me.cbOutImage3.Size = New System.Drawing.Size(PanelTargetY1, 21)
+		Me.cbOutImage3.Size = New System.Drawing.Size(123, 21)
 		Me.cbOutImage3.TabIndex = 6
 		Me.cbOutImage3.Text = "CheckBoxEx3"
 		Me.cbOutImage3.TextIdent = "cbOutImage3"
@@ -392,7 +392,7 @@ Partial Public Class NormalForm
 		Me.cbOutImage2.Location = New System.Drawing.Point(3, 72)
 		Me.cbOutImage2.Name = "cbOutImage2"
 		Me.cbOutImage2.RefreshWindow = Me.imgMain
-		Me.cbOutImage2.Size = New System.Drawing.Size(PanelTargetY1, 21)
+		Me.cbOutImage2.Size = New System.Drawing.Size(123, 21)
 		Me.cbOutImage2.TabIndex = 4
 		Me.cbOutImage2.Text = "CheckBoxEx2"
 		Me.cbOutImage2.TextIdent = "cbOutImage2"
@@ -422,7 +422,7 @@ Partial Public Class NormalForm
 		Me.cbOutImage1.Location = New System.Drawing.Point(3, 43)
 		Me.cbOutImage1.Name = "cbOutImage1"
 		Me.cbOutImage1.RefreshWindow = Me.imgMain
-		Me.cbOutImage1.Size = New System.Drawing.Size(PanelTargetY1, 21)
+		Me.cbOutImage1.Size = New System.Drawing.Size(123, 21)
 		Me.cbOutImage1.TabIndex = 2
 		Me.cbOutImage1.Text = "CheckBoxEx1"
 		Me.cbOutImage1.TextIdent = "cbOutImage1"
@@ -435,7 +435,7 @@ Partial Public Class NormalForm
 		Me.lblOutImage0.DataIdent = ""
 		Me.lblOutImage0.DataType = FZ_CustomControl.DATATYPE.BUTTON
 		Me.lblOutImage0.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-		Me.lblOutImage0.Location = New System.Drawing.Point(153, MaxFilterNum)
+		Me.lblOutImage0.Location = New System.Drawing.Point(153, 16)
 		Me.lblOutImage0.Name = "lblOutImage0"
 		Me.lblOutImage0.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
 		Me.lblOutImage0.RefreshWindow = Nothing
@@ -456,10 +456,10 @@ Partial Public Class NormalForm
 		Me.cbOutImage0.DataType = FZ_CustomControl.DATATYPE.BIT
 		Me.cbOutImage0.Enabled = False
 		Me.cbOutImage0.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-		Me.cbOutImage0.Location = New System.Drawing.Point(3, MaxFilterNum)
+		Me.cbOutImage0.Location = New System.Drawing.Point(3, 16)
 		Me.cbOutImage0.Name = "cbOutImage0"
 		Me.cbOutImage0.RefreshWindow = Me.imgMain
-		Me.cbOutImage0.Size = New System.Drawing.Size(PanelTargetY1, 21)
+		Me.cbOutImage0.Size = New System.Drawing.Size(123, 21)
 		Me.cbOutImage0.TabIndex = 0
 		Me.cbOutImage0.Text = "CheckBoxEx1"
 		Me.cbOutImage0.TextIdent = "cbOutImage0"
@@ -575,7 +575,7 @@ Partial Public Class NormalForm
 		Me.chkJudge2.DataIdent = "testDispFlag1"
 		Me.chkJudge2.DataType = FZ_CustomControl.DATATYPE.BIT
 		Me.chkJudge2.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-		Me.chkJudge2.Location = New System.Drawing.Point(MaxFilterNum, 49)
+		Me.chkJudge2.Location = New System.Drawing.Point(16, 49)
 		Me.chkJudge2.Name = "chkJudge2"
 		Me.chkJudge2.RefreshWindow = Me.imgMain
 		Me.chkJudge2.Size = New System.Drawing.Size(25, 25)
@@ -590,7 +590,7 @@ Partial Public Class NormalForm
 		Me.chkJudge3.DataIdent = "testDispFlag2"
 		Me.chkJudge3.DataType = FZ_CustomControl.DATATYPE.BIT
 		Me.chkJudge3.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-		Me.chkJudge3.Location = New System.Drawing.Point(MaxFilterNum, 76)
+		Me.chkJudge3.Location = New System.Drawing.Point(16, 76)
 		Me.chkJudge3.Name = "chkJudge3"
 		Me.chkJudge3.RefreshWindow = Me.imgMain
 		Me.chkJudge3.Size = New System.Drawing.Size(25, 25)
@@ -605,11 +605,11 @@ Partial Public Class NormalForm
 		Me.chkJudge4.DataIdent = "testDispFlag3"
 		Me.chkJudge4.DataType = FZ_CustomControl.DATATYPE.BIT
 		Me.chkJudge4.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-		Me.chkJudge4.Location = New System.Drawing.Point(MaxFilterNum, 103)
+		Me.chkJudge4.Location = New System.Drawing.Point(16, 103)
 		Me.chkJudge4.Name = "chkJudge4"
 		Me.chkJudge4.RefreshWindow = Me.imgMain
 		Me.chkJudge4.Size = New System.Drawing.Size(25, 25)
-		Me.chkJudge4.TabIndex = GrpDisplayY1
+		Me.chkJudge4.TabIndex = 60
 		Me.chkJudge4.TextIdent = ""
 		Me.chkJudge4.UnitNo = -1
 		Me.chkJudge4.ValueOff = 0
@@ -620,7 +620,7 @@ Partial Public Class NormalForm
 		Me.chkJudge1.DataIdent = "testDispFlag0"
 		Me.chkJudge1.DataType = FZ_CustomControl.DATATYPE.BIT
 		Me.chkJudge1.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-		Me.chkJudge1.Location = New System.Drawing.Point(MaxFilterNum, 22)
+		Me.chkJudge1.Location = New System.Drawing.Point(16, 22)
 		Me.chkJudge1.Name = "chkJudge1"
 		Me.chkJudge1.RefreshWindow = Me.imgMain
 		Me.chkJudge1.Size = New System.Drawing.Size(25, 25)
@@ -661,7 +661,7 @@ Partial Public Class NormalForm
 		Me.LabelEx5.Name = "LabelEx5"
 		Me.LabelEx5.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
 		Me.LabelEx5.RefreshWindow = Nothing
-		Me.LabelEx5.Size = New System.Drawing.Size(168, MaxFilterNum)
+		Me.LabelEx5.Size = New System.Drawing.Size(168, 16)
 		Me.LabelEx5.StopChangeEvent = True
 		Me.LabelEx5.TabIndex = 99
 		Me.LabelEx5.Text = "ラベル最大数:"

@@ -351,7 +351,7 @@ Partial Public Class NormalForm
         Me.tcNormal.Controls.Add(Me.tabRegion)
         Me.tcNormal.Controls.Add(Me.tabImage)
         Me.tcNormal.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-        Me.tcNormal.Location = New System.Drawing.Point(0, MaxFilterNum)
+        Me.tcNormal.Location = New System.Drawing.Point(0, 16)
         Me.tcNormal.Name = "tcNormal"
         Me.tcNormal.SelectedIndex = 0
         Me.tcNormal.Size = New System.Drawing.Size(1024, 728)
@@ -505,7 +505,7 @@ Partial Public Class NormalForm
         Me.chkDispFlag2.DataIdent = "testDispFlag1"
         Me.chkDispFlag2.DataType = FZ_CustomControl.DATATYPE.POINT
         Me.chkDispFlag2.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-        Me.chkDispFlag2.Location = New System.Drawing.Point(MaxFilterNum, 49)
+        Me.chkDispFlag2.Location = New System.Drawing.Point(16, 49)
         Me.chkDispFlag2.Name = "chkDispFlag2"
         Me.chkDispFlag2.RefreshWindow = Me.imgMain
         Me.chkDispFlag2.Size = New System.Drawing.Size(25, 25)
@@ -520,7 +520,7 @@ Partial Public Class NormalForm
         Me.chkDispFlag3.DataIdent = "testDispFlag2"
         Me.chkDispFlag3.DataType = FZ_CustomControl.DATATYPE.POINT
         Me.chkDispFlag3.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-        Me.chkDispFlag3.Location = New System.Drawing.Point(MaxFilterNum, 76)
+        Me.chkDispFlag3.Location = New System.Drawing.Point(16, 76)
         Me.chkDispFlag3.Name = "chkDispFlag3"
         Me.chkDispFlag3.RefreshWindow = Me.imgMain
         Me.chkDispFlag3.Size = New System.Drawing.Size(25, 25)
@@ -535,7 +535,7 @@ Partial Public Class NormalForm
         Me.chkDispFlag1.DataIdent = "testDispFlag0"
         Me.chkDispFlag1.DataType = FZ_CustomControl.DATATYPE.POINT
         Me.chkDispFlag1.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-        Me.chkDispFlag1.Location = New System.Drawing.Point(MaxFilterNum, 22)
+        Me.chkDispFlag1.Location = New System.Drawing.Point(16, 22)
         Me.chkDispFlag1.Name = "chkDispFlag1"
         Me.chkDispFlag1.RefreshWindow = Me.imgMain
         Me.chkDispFlag1.Size = New System.Drawing.Size(25, 25)
@@ -598,11 +598,11 @@ Partial Public Class NormalForm
         Me.chkDispProfile.DataIdent = ""
         Me.chkDispProfile.DataType = FZ_CustomControl.DATATYPE.POINT
         Me.chkDispProfile.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
-        Me.chkDispProfile.Location = New System.Drawing.Point(8, GrpDisplayY1)
+        Me.chkDispProfile.Location = New System.Drawing.Point(8, 60)
         Me.chkDispProfile.Name = "chkDispProfile"
         Me.chkDispProfile.RefreshWindow = Me.imgMain
         Me.chkDispProfile.Size = New System.Drawing.Size(152, 21)
-        Me.chkDispProfile.TabIndex = WM_SETREDRAW
+        Me.chkDispProfile.TabIndex = 11
         Me.chkDispProfile.Text = "プロファイル表示"
         Me.chkDispProfile.TextIdent = "DispProfile"
         Me.chkDispProfile.UnitNo = -1
@@ -648,7 +648,7 @@ Partial Public Class NormalForm
         Me.grpDetector.FrameWidth = 2
         Me.grpDetector.Location = New System.Drawing.Point(357, 108)
         Me.grpDetector.Name = "grpDetector"
-        Me.grpDetector.Size = New System.Drawing.Size(366, PanelDisplaySettingY)
+        Me.grpDetector.Size = New System.Drawing.Size(366, 524)
         Me.grpDetector.TabIndex = 14
         Me.grpDetector.TextIdent = "LineDetector"
         Me.grpDetector.TitleColor = System.Drawing.Color.Black
@@ -685,7 +685,7 @@ Partial Public Class NormalForm
         Me.Guided_lblFilterSizeValue.Name = "Guided_lblFilterSizeValue"
         Me.Guided_lblFilterSizeValue.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.Guided_lblFilterSizeValue.RefreshWindow = Nothing
-        Me.Guided_lblFilterSizeValue.Size = New System.Drawing.Size(GrpDisplayY1, 20)
+        Me.Guided_lblFilterSizeValue.Size = New System.Drawing.Size(60, 20)
         Me.Guided_lblFilterSizeValue.StopChangeEvent = True
         Me.Guided_lblFilterSizeValue.TabIndex = 106
         Me.Guided_lblFilterSizeValue.Text = "n X n"
@@ -749,7 +749,7 @@ Partial Public Class NormalForm
         Me.Guided_ssFilterStrength.Font = New System.Drawing.Font("ＭＳ ゴシック", 10.0!)
         Me.Guided_ssFilterStrength.Interval = 10
         Me.Guided_ssFilterStrength.LargeChange = 10.0R
-        Me.Guided_ssFilterStrength.Location = New System.Drawing.Point(15, GrpDisplayY2)
+        Me.Guided_ssFilterStrength.Location = New System.Drawing.Point(15, 90)
         Me.Guided_ssFilterStrength.MaxValue = 100.0R
         Me.Guided_ssFilterStrength.Measurement = 1.0R
         Me.Guided_ssFilterStrength.MinValue = 1.0R
