@@ -15,31 +15,31 @@ Partial Public Class NormalForm
         '-------------------------------------
         'Target列の幅はGLOBAL変数で持ち再設定する
 
-        Me.grpDispImage.Location = New Point(3, 7)
+        Me.grpDispImage.Location = New Point(LocateX, LocateY)
         ' The target group height comes from the global PanelTargetY1 rather than the designer
         ' size.
-        Me.grpTarget.Location = New Point(3, 7)
+        Me.grpTarget.Location = New Point(LocateX, LocateY)
         Me.grpTarget.Size = New Size(Me.grpTarget.Size.Width, PanelTargetY1)
 
         '-------------------------------------
         'Filter別設定のデフォルト表示位置を再設定
 
-        Me.grpNormal.Location = New Point(3, PanelSettingY1)
+        Me.grpNormal.Location = New Point(LocateX, PanelSettingY1)
         ' All per-filter groups share one position and only one of them is shown at a time.
         ' MultiImg alone starts at PanelSettingY2.
-        Me.grpHalation.Location = New Point(3, PanelSettingY1)
-        Me.grpShading.Location = New Point(3, PanelSettingY1)
-        Me.grpCustom.Location = New Point(3, PanelSettingY1)
-        Me.grpCalc.Location = New Point(3, PanelSettingY1)
-        Me.grpMultiImg.Location = New Point(3, PanelSettingY2)
-        Me.grpBinary.Location = New Point(3, PanelSettingY1)
-        Me.grpColorGray.Location = New Point(3, PanelSettingY1)
-        Me.grpExtract.Location = New Point(3, PanelSettingY1)
-        Me.grpEven.Location = New Point(3, PanelSettingY1)
-        Me.grpLabeling.Location = New Point(3, PanelSettingY1)
-        Me.grpDefect.Location = New Point(3, PanelSettingY1)
-        Me.grpEvenEmpha.Location = New Point(3, PanelSettingY1)
-        Me.grpDetector.Location = New Point(3, PanelSettingY1)
+        Me.grpHalation.Location = New Point(LocateX, PanelSettingY1)
+        Me.grpShading.Location = New Point(LocateX, PanelSettingY1)
+        Me.grpCustom.Location = New Point(LocateX, PanelSettingY1)
+        Me.grpCalc.Location = New Point(LocateX, PanelSettingY1)
+        Me.grpMultiImg.Location = New Point(LocateX, PanelSettingY2)
+        Me.grpBinary.Location = New Point(LocateX, PanelSettingY1)
+        Me.grpColorGray.Location = New Point(LocateX, PanelSettingY1)
+        Me.grpExtract.Location = New Point(LocateX, PanelSettingY1)
+        Me.grpEven.Location = New Point(LocateX, PanelSettingY1)
+        Me.grpLabeling.Location = New Point(LocateX, PanelSettingY1)
+        Me.grpDefect.Location = New Point(LocateX, PanelSettingY1)
+        Me.grpEvenEmpha.Location = New Point(LocateX, PanelSettingY1)
+        Me.grpDetector.Location = New Point(LocateX, PanelSettingY1)
 
 
         '-------------------------------------
@@ -294,17 +294,17 @@ Partial Public Class NormalForm
                     AddHandler imgMain.MouseDown, AddressOf pnlView_MouseDown
                     AddHandler imgMain.MouseMove, AddressOf pnlView_MouseMove
                     imgMain.subNo = SUBNO_ORIGINAL_FILTERIMAGE + _
-                                   (nowFilterNo * SUBNO_COMMON) + 1
+                                   (nowFilterNo * SUBNO_COMMON) + DEFECT_DRAWFIG_SUBNO
                 End If
                 If grpEvenEmpha.Visible Then
                     EvenEmpha_imgHisto.subNo = SUBNO_ORIGINAL_FILTERIMAGE + _
-                                   (nowFilterNo * SUBNO_COMMON) + 1
+                                   (nowFilterNo * SUBNO_COMMON) + SUBNO_EVENEMPHA_HIST
                     EvenEmpha_imgHisto.Refresh()
                     RefleshEvenEmphaValue()
                 End If
                 If grpLabeling.Visible Then
                     imgMain.subNo = SUBNO_ORIGINAL_FILTERIMAGE + _
-                                  (nowFilterNo * SUBNO_COMMON) + 2
+                                  (nowFilterNo * SUBNO_COMMON) + LABELING_DISPFIG_SUBNO
                     set_UnitDataN("flagSettingDisp", 0)
                 End If
                 If grpExtract.Visible Then
@@ -559,7 +559,7 @@ Partial Public Class NormalForm
                 ' For Defect the view uses offset +1 of the filter's image block before its panel
                 ' opens.
                 imgMain.subNo = SUBNO_ORIGINAL_FILTERIMAGE + _
-                                (nowFilterNo * SUBNO_COMMON) + 1
+                                (nowFilterNo * SUBNO_COMMON) + DEFECT_DRAWFIG_SUBNO
                 OpenDefectPanel()
                 DisplayWarnMessage()
             Case "EvenEmpha"

@@ -386,7 +386,7 @@ Partial Public Class NormalForm
         listHeadHeight = height + LIST_HEAD_HEIGHT_OFFSET
 
         'アイテム高さ
-        listItemHeight = height + 0
+        listItemHeight = height + LIST_ITEM_HEIGHT_OFFSET
     End Sub
 
     Private Sub timer_MousePosMonitor_Tick(sender As System.Object, e As System.EventArgs) Handles timer_MousePosMonitor.Tick

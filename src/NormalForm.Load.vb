@@ -86,7 +86,7 @@ Partial Public Class NormalForm
         Me.Labeling_cbExtValue3.DropDownStyle = ComboBoxStyle.DropDownList
 
         ' 標準拡張画面への出力時、標準拡張画像を取得する
-        Me.imgMain.subNo = Me.SUBNO_STANDARD_OUTPUTIMAGE
+        Me.imgMain.subNo = SUBNO_STANDARD_OUTPUTIMAGE
 
     End Sub
     ''' <summary>

@@ -542,7 +542,7 @@ Partial Public Class NormalForm : Inherits ProcItemForm.ProcItemForm
         grpBinary.Visible = False
         grpExtract.Visible = False
         grpLabelingSetting.Visible = False
-        imgMain.subNo = SUBNO_ORIGINAL_FILTERIMAGE + nowFilterNo * SUBNO_COMMON + 2
+        imgMain.subNo = SUBNO_ORIGINAL_FILTERIMAGE + nowFilterNo * SUBNO_COMMON + LABELING_DISPFIG_SUBNO
         grpImage.Visible = False
         grpDisplay.Visible = False
 
