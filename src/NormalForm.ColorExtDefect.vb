@@ -297,8 +297,6 @@ Partial Public Class NormalForm
         colSet.GetFigureColor(clr)
         Call SetUnitFigure(1, clr)
 
-        Dim selColor As Double = UnitDataN("setColorTemp")
-
         lNewR = UnitDataN(nowFilterNo.ToString("00") & "_Even_color1_temp0")
         lNewG = UnitDataN(nowFilterNo.ToString("00") & "_Even_color1_temp1")
         lNewB = UnitDataN(nowFilterNo.ToString("00") & "_Even_color1_temp2")

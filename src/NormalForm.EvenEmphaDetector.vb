@@ -206,7 +206,7 @@ Partial Public Class NormalForm
         Dim Nor As Integer = CInt(UnitDataN(nowFilterNo.ToString("00") & "_" & "EvenEmpha_nor"))
 
         ' 正規化であればレンジは触らせない
-        If Nor <> False.GetHashCode Then
+        If Nor <> 0 Then
             EvenEmpha_lsChange.Enabled = False
             EvenEmpha_lbxChangeSettingRange.Enabled = False
         Else

@@ -76,7 +76,6 @@ Partial Public Class NormalForm
         vsTargetUnit.DataIdent = "unitImage" & nowFilterNo.ToString("00")
 
         cmbFilterImage.DataIdent = "targetNo" & nowFilterNo.ToString("00")
-        Dim orgFilter As Integer = CInt(get_UnitDataN(cmbFilterImage.DataIdent))
         ' The stored targetNo is the zero-based number of an earlier filter, and combo item 0 is
         ' "None", so filter k sits at item k+1. Only 0 to Items.Count-2 is accepted. For example,
         ' with nowFilterNo 3 the items are None plus filters 0 to 2, so a stored 2 selects item 3,
@@ -154,25 +153,18 @@ Partial Public Class NormalForm
                 ' data key are switched per filter kind.
                 Shading_ssFilterSize.MaxValue = 255
                 Shading_ssFilterSize.DataIdent = nowFilterNo.ToString("00") & "_Shading_filterSize"
-                Dim cell_filterSize As Double
-
                 'フィルターサイズ
-                cell_filterSize = get_UnitDataN(nowFilterNo.ToString("00") & "_Shading_filterSize")
-                Shading_ssFilterSize.Measurement = cell_filterSize
+                Shading_ssFilterSize.Measurement = get_UnitDataN(nowFilterNo.ToString("00") & "_Shading_filterSize")
 
             Case "Rank2"
                 Shading_ssFilterSize.MaxValue = 63
                 Shading_ssFilterSize.DataIdent = nowFilterNo.ToString("00") & "_Rank2_filterSize"
-                Dim cell_filterSize As Double
-
                 'フィルターサイズ
-                cell_filterSize = get_UnitDataN(nowFilterNo.ToString("00") & "_Rank2_filterSize")
-                Shading_ssFilterSize.Measurement = cell_filterSize
+                Shading_ssFilterSize.Measurement = get_UnitDataN(nowFilterNo.ToString("00") & "_Rank2_filterSize")
 
             ' The second source image is restored with the same item k+1 rule as the first one.
             Case "MultiImg"
                 'Target
-                Dim orgFilter2 As Integer = CInt(get_UnitDataN(cmbFilterImage2.DataIdent))
                 If (get_UnitDataN(cmbFilterImage2.DataIdent) >= 0 And _
                          get_UnitDataN(cmbFilterImage2.DataIdent) < cmbFilterImage2.Items.Count - 1) Then
                     cmbFilterImage2.SelectedIndex = CInt(get_UnitDataN(cmbFilterImage2.DataIdent) + 1)
@@ -480,7 +472,6 @@ Partial Public Class NormalForm
         vsTargetUnit.DataIdent = "unitImage" & nowFilterNo.ToString("00")
 
         cmbFilterImage.DataIdent = "targetNo" & nowFilterNo.ToString("00")
-        Dim orgFilter As Integer = CInt(get_UnitDataN(cmbFilterImage.DataIdent))
         If (get_UnitDataN(cmbFilterImage.DataIdent) >= 0 And _
             get_UnitDataN(cmbFilterImage.DataIdent) < cmbFilterImage.Items.Count - 1) Then
             cmbFilterImage.SelectedIndex = CInt(get_UnitDataN(cmbFilterImage.DataIdent) + 1)

@@ -321,8 +321,6 @@ Partial Public Class NormalForm
             Return 0
         End If
 
-        stIdx = -1
-        edIdx = -1
         ' Row index from a y position: (y - header + 1) / row height, floored. With a header of 24
         ' and rows of 20, y = 50 gives row 1 and y = 95 gives row 3.
         stIdx = Int((mouseDownPosY - listHeadHeight + 1) / listItemHeight)
@@ -348,7 +346,6 @@ Partial Public Class NormalForm
         Dim filterNum As Integer
         filterNum = CInt(get_UnitDataN("filterNum"))
 
-        elmtIdx = 0
         elmtIdx = Int((pY - listHeadHeight + 1) / listItemHeight)
 
         If elmtIdx < 0 Then
@@ -373,10 +370,6 @@ Partial Public Class NormalForm
 
     Private Sub CalHeight()
 
-        ' 現在指定されているフォントを取得します。
-        Dim fnt As Font = listFilter.Font
-
-        Dim txtSize As Size = TextRenderer.MeasureText("00", fnt)
         '１行目の情報取得
         Dim r As Rectangle = listFilter.Items(0).Bounds
 

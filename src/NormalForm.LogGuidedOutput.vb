@@ -203,7 +203,7 @@ Partial Public Class NormalForm
         ' FilterInfo must be set and listFilter must hold a row at nowFilterNo before this event
         ' fires, or these lookups throw.
         For i As Integer = 0 To FilterInfo.GetLength(0) - 1
-            If (sName = GetText((CStr(FilterInfo(i, 1))))) Then
+            If sName = GetText(FilterInfo(i, 1)) Then
                 [type] = FilterInfo(i, 0)
             End If
         Next

@@ -32,7 +32,6 @@ Partial Public Class NormalForm : Inherits ProcItemForm.ProcItemForm
         vsTargetUnit2.DataIdent = nowFilterNo.ToString("00") & "_MultiImg_unitImage2"
         cmbFilterImage2.DataIdent = nowFilterNo.ToString("00") & "_MultiImg_targetNo2"
         '画像選択
-        val = CInt(Me.get_UnitDataN(cmbFilterImage2.DataIdent))
         ' The stored value is the 0-based number of an earlier filter, while item 0 is the "None"
         ' entry, so the index is shifted by one. With nowFilterNo = 3 there are 4 items, so a
         ' stored 2 selects index 3. A negative value, or a value of 3 or more, falls back to None.

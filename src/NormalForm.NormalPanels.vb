@@ -136,7 +136,6 @@ Partial Public Class NormalForm
         ' Each filter owns a block of sub numbers SUBNO_COMMON wide. Filter 2 goes back to
         ' SUBNO_ORIGINAL_FILTERIMAGE + 2 × SUBNO_COMMON.
         imgMain.subNo = SUBNO_ORIGINAL_FILTERIMAGE + (nowFilterNo * SUBNO_COMMON)
-        imgMain.subNo = SUBNO_ORIGINAL_FILTERIMAGE + (nowFilterNo * SUBNO_COMMON)
 
         'サイズ設定
         grpTarget.Size = New Size(grpTarget.Size.Width, PanelTargetY1)

@@ -12,13 +12,13 @@ Public Class SelectFilter
     '-----------------------------------------------------
     ' 定数定義
     '-----------------------------------------------------
-    Private Const SUBNO_ORIGINAL_PREVIEWIMAGE As Integer = &H186A0
+    Private Const SUBNO_ORIGINAL_PREVIEWIMAGE As Integer = 100000
     Private Const COLON = ":"
 
     '-----------------------------------------------------
     ' 変数定義
     '-----------------------------------------------------
-    Private InsertNo As Integer = (-1)
+    Private InsertNo As Integer = -1
     Private imgDispType As Boolean = False
     Private isInseartFilter As Boolean = False
     ''' <summary>
@@ -150,7 +150,7 @@ Public Class SelectFilter
                     Exit Sub
                 End If
 
-                ' The preview follows the step after InsertNo, e.g. InsertNo 2 gives subNo &H186A0
+                ' The preview follows the step after InsertNo, e.g. InsertNo 2 gives subNo 100000
                 ' + 3.
                 selectFilterImgMain.subNo = (InsertNo + 1) + SUBNO_ORIGINAL_PREVIEWIMAGE
 
