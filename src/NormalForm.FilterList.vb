@@ -194,22 +194,22 @@ Partial Public Class NormalForm
             Return
         End If
 
-        Dim stsUp As Boolean
-        stsUp = True
+        Dim flgUp As Boolean
+        flgUp = True
         flgDown = True
 
         If nowFilterNo = -1 Then
-            stsUp = False
+            flgUp = False
             flgDown = False
         End If
-        If nowFilterNo = 0 Then stsUp = False
+        If nowFilterNo = 0 Then flgUp = False
         If nowFilterNo = filterNum - 1 Then flgDown = False
         If nowFilterNo = filterNum Then
-            stsUp = False
+            flgUp = False
             flgDown = False
         End If
 
-        btnFilterMoveUp.Enabled = stsUp
+        btnFilterMoveUp.Enabled = flgUp
         btnFilterMoveDown.Enabled = flgDown
 
     End Sub

@@ -26,21 +26,21 @@ Partial Public Class NormalForm
         filterName = listFilter.Items(nowFilterNo).SubItems(1).Text
 
         '言語で取得したフィルタ名称からフィルタNoを取得する。
-        Dim curNo As String = ""
+        Dim filterKind As String = ""
 
         ' The list shows translated names, so each entry of FilterInfo is run through GetText to
         ' find the key. The loop does not stop early, so if two entries match, the last one wins.
-        ' If none match, curNo stays empty, no Case applies, and nothing happens.
+        ' If none match, filterKind stays empty, no Case applies, and nothing happens.
         For i As Integer = 0 To FilterInfo.GetLength(0) - 1
 
             If filterName = GetText(FilterInfo(i, 1)) Then
-                curNo = FilterInfo(i, 0) 'パラメータ名称(Key)取得
+                filterKind = FilterInfo(i, 0) 'パラメータ名称(Key)取得
 
             End If
 
         Next
 
-        Select Case curNo
+        Select Case filterKind
             Case "Halation" 'ハレーション補正
                 If grpListFilter.Visible = True Then
                     ' The flag is the filter index plus one, so 0 can mean that no settings panel
@@ -95,8 +95,8 @@ Partial Public Class NormalForm
         ' The key carries the filter number as two digits, for example "imageFormat03". A value of
         ' 1 hides the warning and any other value shows it. CInt throws if the stored value is not
         ' numeric.
-        Dim bufIndicator As Integer = CInt(get_UnitDataN("imageFormat" & nowFilterNo.ToString("00")))
-        If bufIndicator = 1 Then
+        Dim imageFormat As Integer = CInt(get_UnitDataN("imageFormat" & nowFilterNo.ToString("00")))
+        If imageFormat = 1 Then
             '注意メッセージ非表示
             lblAttention.Visible = False
         Else
@@ -587,9 +587,9 @@ Partial Public Class NormalForm
 
         ' An image format of 1 is handled as gray: only the common slider is shown, bound to the
         ' gray thresholds. Any other value gets the colour layout.
-        Dim bufIndicator As Integer = CInt(get_UnitDataN("imageFormat" & nowFilterNo.ToString("00")))
+        Dim imageFormat As Integer = CInt(get_UnitDataN("imageFormat" & nowFilterNo.ToString("00")))
 
-        If bufIndicator = 1 Then
+        If imageFormat = 1 Then
 
             Halation_lblRed.Visible = False
             Halation_lblGreen.Visible = False

@@ -18,8 +18,8 @@ Partial Public Class NormalForm
 
         ' When the stored image format for this slot is 1, the radio buttons leave the slider
         ' enable states unchanged.
-        Dim angleType As Integer = UnitDataN("imageFormat" & nowFilterNo.ToString("00"))
-        If angleType <> 1 Then
+        Dim imageFormat As Integer = UnitDataN("imageFormat" & nowFilterNo.ToString("00"))
+        If imageFormat <> 1 Then
             If Halation_rbCommon.Checked Then
                 Halation_lsCommon.Enabled = True
                 Halation_lsRed.Enabled = False
